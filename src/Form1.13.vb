@@ -324,6 +324,7 @@ Partial Public Class Form1
             GP.ActivateListOnMouseOver = False
             GP.IndexSearches = True
             GP.MaxIndexed = 250
+            GP.Language = CStr(Language.Invariant)
             If File.Exists(PrefsPath) = False Then Exit Sub
             FileOpen(1, PrefsPath, OpenMode.Binary, OpenAccess.Read)
             While Not EOF(1)

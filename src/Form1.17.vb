@@ -730,6 +730,12 @@ Partial Public Class Form1
 
     End Enum
 
+    ''' <summary>The interface languages, as GP.Language stores them; the same values as UILang.</summary>
+    Public Enum Language As Byte
+        Invariant = UILang.Invariant
+        Bulgarian = UILang.BG
+    End Enum
+
     Public Enum CustomDropDownStyle
         DropDown = 0
         DropDownList = 1

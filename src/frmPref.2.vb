@@ -91,3 +91,13 @@ Partial Public Class frmPref
     End Sub
 
 End Class
+Partial Public Class frmPref
+    ' PLACEHOLDER (prefs helper)
+    Private Sub TranslateUI(ByVal culture As CultureInfo)
+    End Sub
+    Public Sub SetMaxThreads(ByVal n As Byte)
+    End Sub
+    Public Function GetMaxThreads() As Byte
+        Return 30
+    End Function
+End Class

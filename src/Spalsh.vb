@@ -1,0 +1,3 @@
+Public Class Spalsh
+    Inherits System.Windows.Forms.Form
+End Class

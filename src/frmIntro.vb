@@ -1,0 +1,5 @@
+Public Class frmIntro
+    Inherits System.Windows.Forms.Form
+    Public Sub New(ByVal culture As Globalization.CultureInfo)
+    End Sub
+End Class
