@@ -52,52 +52,52 @@ Partial Public Class Form1
         Dim Wh35 As New AutoResetEvent(False)
 
 
-        ' A timeout of -1 waits with no limit, and False keeps the registration active after the
-        ' first signal, so setting the same event again can run WaitProc again. The record is
-        ' passed as state, and the returned RegisteredWaitHandle is stored in that record's
-        ' Handle.
-        TaskInfos_35(0).Handle = ThreadPool.RegisterWaitForSingleObject(Wh1, AddressOf WaitProc, TaskInfos_35(0), -1, False)
-        TaskInfos_35(1).Handle = ThreadPool.RegisterWaitForSingleObject(Wh2, AddressOf WaitProc, TaskInfos_35(1), -1, False)
-        TaskInfos_35(2).Handle = ThreadPool.RegisterWaitForSingleObject(Wh3, AddressOf WaitProc, TaskInfos_35(2), -1, False)
-        TaskInfos_35(3).Handle = ThreadPool.RegisterWaitForSingleObject(Wh4, AddressOf WaitProc, TaskInfos_35(3), -1, False)
-        TaskInfos_35(4).Handle = ThreadPool.RegisterWaitForSingleObject(Wh5, AddressOf WaitProc, TaskInfos_35(4), -1, False)
+        ' A timeout of -1 waits with no limit, and True ends the registration after the one signal
+        ' each event gets (under Mono a registration holds a pool thread until it ends, so 35 open
+        ' ones starve the pool). The record is passed as state, and the returned
+        ' RegisteredWaitHandle is stored in that record's Handle.
+        TaskInfos_35(0).Handle = ThreadPool.RegisterWaitForSingleObject(Wh1, AddressOf WaitProc, TaskInfos_35(0), -1, True)
+        TaskInfos_35(1).Handle = ThreadPool.RegisterWaitForSingleObject(Wh2, AddressOf WaitProc, TaskInfos_35(1), -1, True)
+        TaskInfos_35(2).Handle = ThreadPool.RegisterWaitForSingleObject(Wh3, AddressOf WaitProc, TaskInfos_35(2), -1, True)
+        TaskInfos_35(3).Handle = ThreadPool.RegisterWaitForSingleObject(Wh4, AddressOf WaitProc, TaskInfos_35(3), -1, True)
+        TaskInfos_35(4).Handle = ThreadPool.RegisterWaitForSingleObject(Wh5, AddressOf WaitProc, TaskInfos_35(4), -1, True)
 
 
-        TaskInfos_35(5).Handle = ThreadPool.RegisterWaitForSingleObject(Wh6, AddressOf WaitProc, TaskInfos_35(5), -1, False)
-        TaskInfos_35(6).Handle = ThreadPool.RegisterWaitForSingleObject(Wh7, AddressOf WaitProc, TaskInfos_35(6), -1, False)
-        TaskInfos_35(7).Handle = ThreadPool.RegisterWaitForSingleObject(Wh8, AddressOf WaitProc, TaskInfos_35(7), -1, False)
-        TaskInfos_35(8).Handle = ThreadPool.RegisterWaitForSingleObject(Wh9, AddressOf WaitProc, TaskInfos_35(8), -1, False)
-        TaskInfos_35(9).Handle = ThreadPool.RegisterWaitForSingleObject(Wh10, AddressOf WaitProc, TaskInfos_35(9), -1, False)
+        TaskInfos_35(5).Handle = ThreadPool.RegisterWaitForSingleObject(Wh6, AddressOf WaitProc, TaskInfos_35(5), -1, True)
+        TaskInfos_35(6).Handle = ThreadPool.RegisterWaitForSingleObject(Wh7, AddressOf WaitProc, TaskInfos_35(6), -1, True)
+        TaskInfos_35(7).Handle = ThreadPool.RegisterWaitForSingleObject(Wh8, AddressOf WaitProc, TaskInfos_35(7), -1, True)
+        TaskInfos_35(8).Handle = ThreadPool.RegisterWaitForSingleObject(Wh9, AddressOf WaitProc, TaskInfos_35(8), -1, True)
+        TaskInfos_35(9).Handle = ThreadPool.RegisterWaitForSingleObject(Wh10, AddressOf WaitProc, TaskInfos_35(9), -1, True)
 
-        TaskInfos_35(ThreadNum_10).Handle = ThreadPool.RegisterWaitForSingleObject(Wh11, AddressOf WaitProc, TaskInfos_35(ThreadNum_10), -1, False)
-        TaskInfos_35(11).Handle = ThreadPool.RegisterWaitForSingleObject(Wh12, AddressOf WaitProc, TaskInfos_35(11), -1, False)
-        TaskInfos_35(12).Handle = ThreadPool.RegisterWaitForSingleObject(Wh13, AddressOf WaitProc, TaskInfos_35(12), -1, False)
-        TaskInfos_35(13).Handle = ThreadPool.RegisterWaitForSingleObject(Wh14, AddressOf WaitProc, TaskInfos_35(13), -1, False)
-        TaskInfos_35(14).Handle = ThreadPool.RegisterWaitForSingleObject(Wh15, AddressOf WaitProc, TaskInfos_35(14), -1, False)
+        TaskInfos_35(ThreadNum_10).Handle = ThreadPool.RegisterWaitForSingleObject(Wh11, AddressOf WaitProc, TaskInfos_35(ThreadNum_10), -1, True)
+        TaskInfos_35(11).Handle = ThreadPool.RegisterWaitForSingleObject(Wh12, AddressOf WaitProc, TaskInfos_35(11), -1, True)
+        TaskInfos_35(12).Handle = ThreadPool.RegisterWaitForSingleObject(Wh13, AddressOf WaitProc, TaskInfos_35(12), -1, True)
+        TaskInfos_35(13).Handle = ThreadPool.RegisterWaitForSingleObject(Wh14, AddressOf WaitProc, TaskInfos_35(13), -1, True)
+        TaskInfos_35(14).Handle = ThreadPool.RegisterWaitForSingleObject(Wh15, AddressOf WaitProc, TaskInfos_35(14), -1, True)
 
-        TaskInfos_35(ThreadNum_15).Handle = ThreadPool.RegisterWaitForSingleObject(Wh16, AddressOf WaitProc, TaskInfos_35(ThreadNum_15), -1, False)
-        TaskInfos_35(16).Handle = ThreadPool.RegisterWaitForSingleObject(Wh17, AddressOf WaitProc, TaskInfos_35(16), -1, False)
-        TaskInfos_35(17).Handle = ThreadPool.RegisterWaitForSingleObject(Wh18, AddressOf WaitProc, TaskInfos_35(17), -1, False)
-        TaskInfos_35(18).Handle = ThreadPool.RegisterWaitForSingleObject(Wh19, AddressOf WaitProc, TaskInfos_35(18), -1, False)
-        TaskInfos_35(19).Handle = ThreadPool.RegisterWaitForSingleObject(Wh20, AddressOf WaitProc, TaskInfos_35(19), -1, False)
+        TaskInfos_35(ThreadNum_15).Handle = ThreadPool.RegisterWaitForSingleObject(Wh16, AddressOf WaitProc, TaskInfos_35(ThreadNum_15), -1, True)
+        TaskInfos_35(16).Handle = ThreadPool.RegisterWaitForSingleObject(Wh17, AddressOf WaitProc, TaskInfos_35(16), -1, True)
+        TaskInfos_35(17).Handle = ThreadPool.RegisterWaitForSingleObject(Wh18, AddressOf WaitProc, TaskInfos_35(17), -1, True)
+        TaskInfos_35(18).Handle = ThreadPool.RegisterWaitForSingleObject(Wh19, AddressOf WaitProc, TaskInfos_35(18), -1, True)
+        TaskInfos_35(19).Handle = ThreadPool.RegisterWaitForSingleObject(Wh20, AddressOf WaitProc, TaskInfos_35(19), -1, True)
 
-        TaskInfos_35(ThreadNum_20).Handle = ThreadPool.RegisterWaitForSingleObject(Wh21, AddressOf WaitProc, TaskInfos_35(ThreadNum_20), -1, False)
-        TaskInfos_35(21).Handle = ThreadPool.RegisterWaitForSingleObject(Wh22, AddressOf WaitProc, TaskInfos_35(21), -1, False)
-        TaskInfos_35(22).Handle = ThreadPool.RegisterWaitForSingleObject(Wh23, AddressOf WaitProc, TaskInfos_35(22), -1, False)
-        TaskInfos_35(23).Handle = ThreadPool.RegisterWaitForSingleObject(Wh24, AddressOf WaitProc, TaskInfos_35(23), -1, False)
-        TaskInfos_35(24).Handle = ThreadPool.RegisterWaitForSingleObject(Wh25, AddressOf WaitProc, TaskInfos_35(24), -1, False)
+        TaskInfos_35(ThreadNum_20).Handle = ThreadPool.RegisterWaitForSingleObject(Wh21, AddressOf WaitProc, TaskInfos_35(ThreadNum_20), -1, True)
+        TaskInfos_35(21).Handle = ThreadPool.RegisterWaitForSingleObject(Wh22, AddressOf WaitProc, TaskInfos_35(21), -1, True)
+        TaskInfos_35(22).Handle = ThreadPool.RegisterWaitForSingleObject(Wh23, AddressOf WaitProc, TaskInfos_35(22), -1, True)
+        TaskInfos_35(23).Handle = ThreadPool.RegisterWaitForSingleObject(Wh24, AddressOf WaitProc, TaskInfos_35(23), -1, True)
+        TaskInfos_35(24).Handle = ThreadPool.RegisterWaitForSingleObject(Wh25, AddressOf WaitProc, TaskInfos_35(24), -1, True)
 
-        TaskInfos_35(ThreadNum_25).Handle = ThreadPool.RegisterWaitForSingleObject(Wh26, AddressOf WaitProc, TaskInfos_35(ThreadNum_25), -1, False)
-        TaskInfos_35(26).Handle = ThreadPool.RegisterWaitForSingleObject(Wh27, AddressOf WaitProc, TaskInfos_35(26), -1, False)
-        TaskInfos_35(27).Handle = ThreadPool.RegisterWaitForSingleObject(Wh28, AddressOf WaitProc, TaskInfos_35(27), -1, False)
-        TaskInfos_35(28).Handle = ThreadPool.RegisterWaitForSingleObject(Wh29, AddressOf WaitProc, TaskInfos_35(28), -1, False)
-        TaskInfos_35(29).Handle = ThreadPool.RegisterWaitForSingleObject(Wh30, AddressOf WaitProc, TaskInfos_35(29), -1, False)
+        TaskInfos_35(ThreadNum_25).Handle = ThreadPool.RegisterWaitForSingleObject(Wh26, AddressOf WaitProc, TaskInfos_35(ThreadNum_25), -1, True)
+        TaskInfos_35(26).Handle = ThreadPool.RegisterWaitForSingleObject(Wh27, AddressOf WaitProc, TaskInfos_35(26), -1, True)
+        TaskInfos_35(27).Handle = ThreadPool.RegisterWaitForSingleObject(Wh28, AddressOf WaitProc, TaskInfos_35(27), -1, True)
+        TaskInfos_35(28).Handle = ThreadPool.RegisterWaitForSingleObject(Wh29, AddressOf WaitProc, TaskInfos_35(28), -1, True)
+        TaskInfos_35(29).Handle = ThreadPool.RegisterWaitForSingleObject(Wh30, AddressOf WaitProc, TaskInfos_35(29), -1, True)
 
-        TaskInfos_35(ThreadNum_30).Handle = ThreadPool.RegisterWaitForSingleObject(Wh31, AddressOf WaitProc, TaskInfos_35(ThreadNum_30), -1, False)
-        TaskInfos_35(31).Handle = ThreadPool.RegisterWaitForSingleObject(Wh32, AddressOf WaitProc, TaskInfos_35(31), -1, False)
-        TaskInfos_35(32).Handle = ThreadPool.RegisterWaitForSingleObject(Wh33, AddressOf WaitProc, TaskInfos_35(32), -1, False)
-        TaskInfos_35(33).Handle = ThreadPool.RegisterWaitForSingleObject(Wh34, AddressOf WaitProc, TaskInfos_35(33), -1, False)
-        TaskInfos_35(34).Handle = ThreadPool.RegisterWaitForSingleObject(Wh35, AddressOf WaitProc, TaskInfos_35(34), -1, False)
+        TaskInfos_35(ThreadNum_30).Handle = ThreadPool.RegisterWaitForSingleObject(Wh31, AddressOf WaitProc, TaskInfos_35(ThreadNum_30), -1, True)
+        TaskInfos_35(31).Handle = ThreadPool.RegisterWaitForSingleObject(Wh32, AddressOf WaitProc, TaskInfos_35(31), -1, True)
+        TaskInfos_35(32).Handle = ThreadPool.RegisterWaitForSingleObject(Wh33, AddressOf WaitProc, TaskInfos_35(32), -1, True)
+        TaskInfos_35(33).Handle = ThreadPool.RegisterWaitForSingleObject(Wh34, AddressOf WaitProc, TaskInfos_35(33), -1, True)
+        TaskInfos_35(34).Handle = ThreadPool.RegisterWaitForSingleObject(Wh35, AddressOf WaitProc, TaskInfos_35(34), -1, True)
         ' No event is set before or during this 100 ms pause, so no WaitProc from this run can
         ' start yet. This also means every Handle is already stored when the first callback runs.
         ' The calling thread is blocked for the whole pause.
@@ -342,44 +342,44 @@ Partial Public Class Form1
         Dim Wh29 As New AutoResetEvent(False)
         Dim Wh30 As New AutoResetEvent(False)
 
-        ' Wait with no limit and keep the registration after each signal. The record is the
+        ' Wait with no limit and end the registration after its one signal. The record is the
         ' callback state, and its Handle keeps the registration.
-        TaskInfos_30(0).Handle = ThreadPool.RegisterWaitForSingleObject(Wh1, AddressOf WaitProc, TaskInfos_30(0), -1, False)
-        TaskInfos_30(1).Handle = ThreadPool.RegisterWaitForSingleObject(Wh2, AddressOf WaitProc, TaskInfos_30(1), -1, False)
-        TaskInfos_30(2).Handle = ThreadPool.RegisterWaitForSingleObject(Wh3, AddressOf WaitProc, TaskInfos_30(2), -1, False)
-        TaskInfos_30(3).Handle = ThreadPool.RegisterWaitForSingleObject(Wh4, AddressOf WaitProc, TaskInfos_30(3), -1, False)
-        TaskInfos_30(4).Handle = ThreadPool.RegisterWaitForSingleObject(Wh5, AddressOf WaitProc, TaskInfos_30(4), -1, False)
+        TaskInfos_30(0).Handle = ThreadPool.RegisterWaitForSingleObject(Wh1, AddressOf WaitProc, TaskInfos_30(0), -1, True)
+        TaskInfos_30(1).Handle = ThreadPool.RegisterWaitForSingleObject(Wh2, AddressOf WaitProc, TaskInfos_30(1), -1, True)
+        TaskInfos_30(2).Handle = ThreadPool.RegisterWaitForSingleObject(Wh3, AddressOf WaitProc, TaskInfos_30(2), -1, True)
+        TaskInfos_30(3).Handle = ThreadPool.RegisterWaitForSingleObject(Wh4, AddressOf WaitProc, TaskInfos_30(3), -1, True)
+        TaskInfos_30(4).Handle = ThreadPool.RegisterWaitForSingleObject(Wh5, AddressOf WaitProc, TaskInfos_30(4), -1, True)
 
 
-        TaskInfos_30(5).Handle = ThreadPool.RegisterWaitForSingleObject(Wh6, AddressOf WaitProc, TaskInfos_30(5), -1, False)
-        TaskInfos_30(6).Handle = ThreadPool.RegisterWaitForSingleObject(Wh7, AddressOf WaitProc, TaskInfos_30(6), -1, False)
-        TaskInfos_30(7).Handle = ThreadPool.RegisterWaitForSingleObject(Wh8, AddressOf WaitProc, TaskInfos_30(7), -1, False)
-        TaskInfos_30(8).Handle = ThreadPool.RegisterWaitForSingleObject(Wh9, AddressOf WaitProc, TaskInfos_30(8), -1, False)
-        TaskInfos_30(9).Handle = ThreadPool.RegisterWaitForSingleObject(Wh10, AddressOf WaitProc, TaskInfos_30(9), -1, False)
+        TaskInfos_30(5).Handle = ThreadPool.RegisterWaitForSingleObject(Wh6, AddressOf WaitProc, TaskInfos_30(5), -1, True)
+        TaskInfos_30(6).Handle = ThreadPool.RegisterWaitForSingleObject(Wh7, AddressOf WaitProc, TaskInfos_30(6), -1, True)
+        TaskInfos_30(7).Handle = ThreadPool.RegisterWaitForSingleObject(Wh8, AddressOf WaitProc, TaskInfos_30(7), -1, True)
+        TaskInfos_30(8).Handle = ThreadPool.RegisterWaitForSingleObject(Wh9, AddressOf WaitProc, TaskInfos_30(8), -1, True)
+        TaskInfos_30(9).Handle = ThreadPool.RegisterWaitForSingleObject(Wh10, AddressOf WaitProc, TaskInfos_30(9), -1, True)
 
-        TaskInfos_30(ThreadNum_10).Handle = ThreadPool.RegisterWaitForSingleObject(Wh11, AddressOf WaitProc, TaskInfos_30(ThreadNum_10), -1, False)
-        TaskInfos_30(11).Handle = ThreadPool.RegisterWaitForSingleObject(Wh12, AddressOf WaitProc, TaskInfos_30(11), -1, False)
-        TaskInfos_30(12).Handle = ThreadPool.RegisterWaitForSingleObject(Wh13, AddressOf WaitProc, TaskInfos_30(12), -1, False)
-        TaskInfos_30(13).Handle = ThreadPool.RegisterWaitForSingleObject(Wh14, AddressOf WaitProc, TaskInfos_30(13), -1, False)
-        TaskInfos_30(14).Handle = ThreadPool.RegisterWaitForSingleObject(Wh15, AddressOf WaitProc, TaskInfos_30(14), -1, False)
+        TaskInfos_30(ThreadNum_10).Handle = ThreadPool.RegisterWaitForSingleObject(Wh11, AddressOf WaitProc, TaskInfos_30(ThreadNum_10), -1, True)
+        TaskInfos_30(11).Handle = ThreadPool.RegisterWaitForSingleObject(Wh12, AddressOf WaitProc, TaskInfos_30(11), -1, True)
+        TaskInfos_30(12).Handle = ThreadPool.RegisterWaitForSingleObject(Wh13, AddressOf WaitProc, TaskInfos_30(12), -1, True)
+        TaskInfos_30(13).Handle = ThreadPool.RegisterWaitForSingleObject(Wh14, AddressOf WaitProc, TaskInfos_30(13), -1, True)
+        TaskInfos_30(14).Handle = ThreadPool.RegisterWaitForSingleObject(Wh15, AddressOf WaitProc, TaskInfos_30(14), -1, True)
 
-        TaskInfos_30(ThreadNum_15).Handle = ThreadPool.RegisterWaitForSingleObject(Wh16, AddressOf WaitProc, TaskInfos_30(ThreadNum_15), -1, False)
-        TaskInfos_30(16).Handle = ThreadPool.RegisterWaitForSingleObject(Wh17, AddressOf WaitProc, TaskInfos_30(16), -1, False)
-        TaskInfos_30(17).Handle = ThreadPool.RegisterWaitForSingleObject(Wh18, AddressOf WaitProc, TaskInfos_30(17), -1, False)
-        TaskInfos_30(18).Handle = ThreadPool.RegisterWaitForSingleObject(Wh19, AddressOf WaitProc, TaskInfos_30(18), -1, False)
-        TaskInfos_30(19).Handle = ThreadPool.RegisterWaitForSingleObject(Wh20, AddressOf WaitProc, TaskInfos_30(19), -1, False)
+        TaskInfos_30(ThreadNum_15).Handle = ThreadPool.RegisterWaitForSingleObject(Wh16, AddressOf WaitProc, TaskInfos_30(ThreadNum_15), -1, True)
+        TaskInfos_30(16).Handle = ThreadPool.RegisterWaitForSingleObject(Wh17, AddressOf WaitProc, TaskInfos_30(16), -1, True)
+        TaskInfos_30(17).Handle = ThreadPool.RegisterWaitForSingleObject(Wh18, AddressOf WaitProc, TaskInfos_30(17), -1, True)
+        TaskInfos_30(18).Handle = ThreadPool.RegisterWaitForSingleObject(Wh19, AddressOf WaitProc, TaskInfos_30(18), -1, True)
+        TaskInfos_30(19).Handle = ThreadPool.RegisterWaitForSingleObject(Wh20, AddressOf WaitProc, TaskInfos_30(19), -1, True)
 
-        TaskInfos_30(ThreadNum_20).Handle = ThreadPool.RegisterWaitForSingleObject(Wh21, AddressOf WaitProc, TaskInfos_30(ThreadNum_20), -1, False)
-        TaskInfos_30(21).Handle = ThreadPool.RegisterWaitForSingleObject(Wh22, AddressOf WaitProc, TaskInfos_30(21), -1, False)
-        TaskInfos_30(22).Handle = ThreadPool.RegisterWaitForSingleObject(Wh23, AddressOf WaitProc, TaskInfos_30(22), -1, False)
-        TaskInfos_30(23).Handle = ThreadPool.RegisterWaitForSingleObject(Wh24, AddressOf WaitProc, TaskInfos_30(23), -1, False)
-        TaskInfos_30(24).Handle = ThreadPool.RegisterWaitForSingleObject(Wh25, AddressOf WaitProc, TaskInfos_30(24), -1, False)
+        TaskInfos_30(ThreadNum_20).Handle = ThreadPool.RegisterWaitForSingleObject(Wh21, AddressOf WaitProc, TaskInfos_30(ThreadNum_20), -1, True)
+        TaskInfos_30(21).Handle = ThreadPool.RegisterWaitForSingleObject(Wh22, AddressOf WaitProc, TaskInfos_30(21), -1, True)
+        TaskInfos_30(22).Handle = ThreadPool.RegisterWaitForSingleObject(Wh23, AddressOf WaitProc, TaskInfos_30(22), -1, True)
+        TaskInfos_30(23).Handle = ThreadPool.RegisterWaitForSingleObject(Wh24, AddressOf WaitProc, TaskInfos_30(23), -1, True)
+        TaskInfos_30(24).Handle = ThreadPool.RegisterWaitForSingleObject(Wh25, AddressOf WaitProc, TaskInfos_30(24), -1, True)
 
-        TaskInfos_30(ThreadNum_25).Handle = ThreadPool.RegisterWaitForSingleObject(Wh26, AddressOf WaitProc, TaskInfos_30(ThreadNum_25), -1, False)
-        TaskInfos_30(26).Handle = ThreadPool.RegisterWaitForSingleObject(Wh27, AddressOf WaitProc, TaskInfos_30(26), -1, False)
-        TaskInfos_30(27).Handle = ThreadPool.RegisterWaitForSingleObject(Wh28, AddressOf WaitProc, TaskInfos_30(27), -1, False)
-        TaskInfos_30(28).Handle = ThreadPool.RegisterWaitForSingleObject(Wh29, AddressOf WaitProc, TaskInfos_30(28), -1, False)
-        TaskInfos_30(29).Handle = ThreadPool.RegisterWaitForSingleObject(Wh30, AddressOf WaitProc, TaskInfos_30(29), -1, False)
+        TaskInfos_30(ThreadNum_25).Handle = ThreadPool.RegisterWaitForSingleObject(Wh26, AddressOf WaitProc, TaskInfos_30(ThreadNum_25), -1, True)
+        TaskInfos_30(26).Handle = ThreadPool.RegisterWaitForSingleObject(Wh27, AddressOf WaitProc, TaskInfos_30(26), -1, True)
+        TaskInfos_30(27).Handle = ThreadPool.RegisterWaitForSingleObject(Wh28, AddressOf WaitProc, TaskInfos_30(27), -1, True)
+        TaskInfos_30(28).Handle = ThreadPool.RegisterWaitForSingleObject(Wh29, AddressOf WaitProc, TaskInfos_30(28), -1, True)
+        TaskInfos_30(29).Handle = ThreadPool.RegisterWaitForSingleObject(Wh30, AddressOf WaitProc, TaskInfos_30(29), -1, True)
         ' Nothing is signalled yet, so no callback can run during this 100 ms pause.
         System.Threading.Thread.Sleep(100)
         ' Touches a control, so this method must be called on the UI thread.

@@ -30,19 +30,19 @@ Partial Public Class Form1
         ' runs from these registrations. Every event starts unsignalled, so no task runs until the
         ' Select Case below sets its event.
         Task.Handle = ThreadPool.RegisterWaitForSingleObject(autoEvents1, _
-           New WaitOrTimerCallback(AddressOf WaitProc), Task, -1, False)
+           New WaitOrTimerCallback(AddressOf WaitProc), Task, -1, True)
         Task = TaskInfos(1)
         Task.Handle = ThreadPool.RegisterWaitForSingleObject(autoEvents2, _
-           New WaitOrTimerCallback(AddressOf WaitProc), Task, -1, False)
+           New WaitOrTimerCallback(AddressOf WaitProc), Task, -1, True)
         Task = TaskInfos(2)
         Task.Handle = ThreadPool.RegisterWaitForSingleObject(autoEvents3, _
-           New WaitOrTimerCallback(AddressOf WaitProc), Task, -1, False)
+           New WaitOrTimerCallback(AddressOf WaitProc), Task, -1, True)
         Task = TaskInfos(3)
         Task.Handle = ThreadPool.RegisterWaitForSingleObject(autoEvents4, _
-           New WaitOrTimerCallback(AddressOf WaitProc), Task, -1, False)
+           New WaitOrTimerCallback(AddressOf WaitProc), Task, -1, True)
         Task = TaskInfos(4)
         Task.Handle = ThreadPool.RegisterWaitForSingleObject(autoEvents5, _
-           New WaitOrTimerCallback(AddressOf WaitProc), Task, -1, False)
+           New WaitOrTimerCallback(AddressOf WaitProc), Task, -1, True)
 
         lblSpath.Text = TempPath
 
@@ -90,13 +90,13 @@ Partial Public Class Form1
         Dim Task As TaskInfo
         Task = TaskInfos_3(0)
         Task.Handle = ThreadPool.RegisterWaitForSingleObject(autoEvents1, _
-           New WaitOrTimerCallback(AddressOf WaitProc), Task, -1, False)
+           New WaitOrTimerCallback(AddressOf WaitProc), Task, -1, True)
         Task = TaskInfos_3(1)
         Task.Handle = ThreadPool.RegisterWaitForSingleObject(autoEvents2, _
-           New WaitOrTimerCallback(AddressOf WaitProc), Task, -1, False)
+           New WaitOrTimerCallback(AddressOf WaitProc), Task, -1, True)
         Task = TaskInfos_3(2)
         Task.Handle = ThreadPool.RegisterWaitForSingleObject(autoEvents3, _
-           New WaitOrTimerCallback(AddressOf WaitProc), Task, -1, False)
+           New WaitOrTimerCallback(AddressOf WaitProc), Task, -1, True)
 
         lblSpath.Text = TempPath
 
@@ -149,16 +149,15 @@ Partial Public Class Form1
                         If stopSrch Then EnableGUI() : Exit Sub
                         If mUserPatternsCount > 0 Then
                             GetDirs_MultiPattern(Paths.Item(.iStartPIndex))
-                            ' In the single-path case the count is taken between the folder scan
-                            ' and the file scan. In the range case below it is taken once, after
-                            ' the loop.
-                            EnableNum += 1
                             GetFiles_MultiPattern(Paths.Item(.iStartPIndex))
                         Else
                             GetDirs(Paths.Item(.iStartPIndex))
-                            EnableNum += 1
                             GetFiles(Paths.Item(.iStartPIndex))
                         End If
+                        ' The count is taken once the task's work is done, as in the range case
+                        ' below, so EnableGUI cannot run while a task still adds rows. Up to 35
+                        ' tasks count at once, hence Interlocked.
+                        Interlocked.Increment(EnableNum)
                         If pb.Maximum >= pb.Value + 5 Then pb.Value += 5
                     End If
                 Else
@@ -176,7 +175,7 @@ Partial Public Class Form1
                         End If
                         If stopSrch Then EnableGUI() : Exit Sub
                     Next
-                    EnableNum += 1
+                    Interlocked.Increment(EnableNum)
                     If pb.Maximum >= pb.Value + 5 Then pb.Value += 5
                 End If
                 If stopSrch Then EnableGUI() : Exit Sub
@@ -412,15 +411,17 @@ Partial Public Class Form1
     ''' <summary>
     ''' Check-and-record: the first call for a path returns False and adds it, and later calls
     ''' return True. StringCollection.Contains is case-sensitive, so "C:\A" and "c:\a" count as
-    ''' different paths.
+    ''' different paths. Up to 35 search tasks call it at once, hence the lock.
     ''' </summary>
     Private Function HasBeenUsed(ByVal pathToCheck As String) As Boolean
-        If UsedPaths.Contains(pathToCheck) Then
-            Return True
-        Else
-            UsedPaths.Add(pathToCheck)
-            Return False
-        End If
+        SyncLock UsedPaths
+            If UsedPaths.Contains(pathToCheck) Then
+                Return True
+            Else
+                UsedPaths.Add(pathToCheck)
+                Return False
+            End If
+        End SyncLock
     End Function
 
     ''' <summary>
@@ -512,10 +513,10 @@ Partial Public Class Form1
             Exit Sub
         End If
         Try
-            ' Surrounding spaces are removed, and the path is passed to the program as its whole
-            ' argument string.
+            ' Surrounding spaces are removed, and the path is passed to the program quoted, as one
+            ' argument even when it holds spaces.
             filename = filename.Trim
-            Process.Start(ProgramPath, filename)
+            Process.Start(ProgramPath, """" & filename & """")
         Catch ex As Exception
             ShowError(ex, GetResourceString("errOpen"))
             ManagePath = ""
@@ -556,8 +557,8 @@ Partial Public Class Form1
                 ' Read-only and system files each need their own confirmation. Each prompt
                 ' defaults to No or Cancel, so pressing Enter never deletes.
                 If (System.IO.File.GetAttributes(filename) And IO.FileAttributes.ReadOnly) = IO.FileAttributes.ReadOnly Then
-                    Me.Text = GetResourceString("msgReadOnlyText").Replace("%1", Path.GetFileName(filename))
-                    result = MessageBox.Show(Me.Text, _
+                    Dim msgRO As String = GetResourceString("msgReadOnlyText").Replace("%1", Path.GetFileName(filename))
+                    result = MessageBox.Show(msgRO, _
                         GetResourceString("msgReadOnly"), _
                         MessageBoxButtons.YesNo, _
                         MessageBoxIcon.Question, _
@@ -605,6 +606,7 @@ Partial Public Class Form1
                 ' unchanged.
                 lvFiles.Items.RemoveAt(NameInx)
                 lvFiles.Refresh()
+                lblNum.Text = lvFiles.Items.Count.ToString(FoundPattern)
                 ManagePath = ""
                 Application.DoEvents()
             Catch ex As Exception
@@ -683,7 +685,7 @@ Partial Public Class Form1
                 Application.DoEvents()
                 With lvFiles.Items(NameInx)
                     .Text = temp
-                    .SubItems(3).Text = System.IO.File.GetLastAccessTime(sLeft).ToLongDateString
+                    .SubItems(3).Text = System.IO.File.GetLastWriteTime(sLeft).ToString("dd/MMMM/yyyy", currentCulture)
                 End With
                 lvFiles.Refresh()
                 Application.DoEvents()

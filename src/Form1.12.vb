@@ -55,6 +55,7 @@ Partial Public Class Form1
 
                 'Make sure that the View option is visible
                 Me.mnuFile_View.Visible = True
+                Me.MenuItem16.Visible = True
 
                 'Ture on the unselected single-selection menu items
                 Me.mnuFile_Move.Visible = True
@@ -176,6 +177,7 @@ Partial Public Class Form1
 
 					'Set flag to reffer that it is in muti select
 					MultiSelect = True
+					Me.MenuItem16.Visible = True
 					Me.MenuItem42.Visible = False
 					Me.mnuFile_DelOne.Shortcut = Nothing
 					mnuFile_DelOne.Visible = False

@@ -426,10 +426,9 @@ Partial Public Class Form1
                 cboCreated.Font = New Font(GP.FNM, 8, FontStyle.Regular)
             End Try
 
-            If GP.Language = 1 Then
-                mnuLang_BG.Checked = True
-                mnuLang_Invariant.Checked = False
-            End If
+            ' Both ticks follow the imported language, so either menu item can switch back.
+            mnuLang_BG.Checked = (GP.Language = 1)
+            mnuLang_Invariant.Checked = Not mnuLang_BG.Checked
 
             Try
                 GP.BintToCol()
@@ -488,6 +487,8 @@ Partial Public Class Form1
                     currentCulture = CultureInfo.InvariantCulture
             End Select
             TranslateUI(currentCulture)
+            System.Threading.Thread.CurrentThread.CurrentUICulture = currentCulture
+            System.Threading.Thread.CurrentThread.CurrentCulture = currentCulture
         Catch ex As Exception
 
         End Try

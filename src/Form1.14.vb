@@ -60,6 +60,7 @@ Partial Public Class Form1
                 Prog = RProgs(ss)
                 FilePut(33, Prog)
             Next
+            GetFormLayout()
             FilePut(33, FL)
             ' The strings go through FilePutObject, which stores a type tag with each value, so
             ' they must be read back with FileGetObject and not FileGet.
@@ -183,6 +184,32 @@ Partial Public Class Form1
             ' failure stay applied.
             FileClose(33)
         End Try
+    End Sub
+    ''' <summary>
+    ''' Fills FL from the window: position, size and the widths of the four result columns.
+    ''' </summary>
+    Private Sub GetFormLayout()
+        FL.X = Me.Location.X
+        FL.Y = Me.Location.Y
+        FL.Width = Me.Width
+        FL.Height = Me.Height
+        FL.CM.widthFile = chFileName.Width
+        FL.CM.widthDir = chFullPath.Width
+        FL.CM.widthSize = chSize.Width
+        FL.CM.widthDate = chModif.Width
+    End Sub
+    ''' <summary>
+    ''' Applies the layout in FL to the window, the counterpart of GetFormLayout. A layout whose
+    ''' width is 0 was never filled and is skipped.
+    ''' </summary>
+    Private Sub refreshForm()
+        If FL.Width = 0 Then Exit Sub
+        Me.Location = New Point(FL.X, FL.Y)
+        Me.Size = New Size(FL.Width, FL.Height)
+        chFileName.Width = FL.CM.widthFile
+        chFullPath.Width = FL.CM.widthDir
+        chSize.Width = FL.CM.widthSize
+        chModif.Width = FL.CM.widthDate
     End Sub
 
 #End Region
@@ -388,11 +415,11 @@ Partial Public Class Form1
                         If CS = 1 Then
                             tempName = Path.GetExtension(LVItem.Text)
                         ElseIf CS = 0 Then
-                            tempName = Path.GetFileNameWithoutExtension(LVItem.Text.ToLower)
+                            tempName = Path.GetFileNameWithoutExtension(LVItem.Text)
                         Else
-                            tempName = LVItem.SubItems(1).Text.ToLower
+                            tempName = LVItem.SubItems(1).Text
                         End If
-                        If tempName.IndexOf(text.ToLower) <> -1 Then
+                        If tempName.IndexOf(text) <> -1 Then
                             lvFiles.Items(LVItem.Index).Selected = False
                         End If
                     Next

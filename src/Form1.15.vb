@@ -323,6 +323,34 @@ Partial Public Class Form1
                 Return True
             End If
         End If
+
+        If Hidden AndAlso Not ROnly Then
+            If Archive AndAlso System Then
+                If Not CheckedFileAttributes And IO.FileAttributes.Hidden Then Return False
+
+                If CheckedFileAttributes And IO.FileAttributes.ReadOnly Then Return False
+
+                If Not CheckedFileAttributes And IO.FileAttributes.Archive Then Return False
+
+                If Not CheckedFileAttributes And IO.FileAttributes.System Then Return False
+
+                Return True
+            End If
+        End If
+
+        If Hidden AndAlso ROnly Then
+            If Not Archive AndAlso System Then
+                If Not CheckedFileAttributes And IO.FileAttributes.Hidden Then Return False
+
+                If Not CheckedFileAttributes And IO.FileAttributes.ReadOnly Then Return False
+
+                If CheckedFileAttributes And IO.FileAttributes.Archive Then Return False
+
+                If Not CheckedFileAttributes And IO.FileAttributes.System Then Return False
+
+                Return True
+            End If
+        End If
     End Function
 
     Private Sub SetNormalStatus(ByVal sender As Object, ByVal e As System.EventArgs)
@@ -351,6 +379,16 @@ Partial Public Class Form1
 
 #Region " Hold "
 
+    ''' <summary>
+    ''' A list held before the last exit can be fetched at once: Fetch and Clear Hold follow the
+    ''' hold file, as Reset and NoItemsSelected set them.
+    ''' </summary>
+    Private Sub Hold_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        FetchFull = File.Exists(HoldPath)
+        mnuEdit_Fetch.Enabled = FetchFull
+        mnuEdit_ClearHold.Enabled = FetchFull
+    End Sub
+
     Private Sub mnuEdit_Hold_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuEdit_Hold.Click
         ' An empty list has nothing to hold, so the Hold command is turned off until something
         ' enables it again.
@@ -368,7 +406,7 @@ Partial Public Class Form1
             ' File.Create replaces any existing hold file and uses a 1 KB buffer.
             Str = File.Create(HoldPath, 1024)
         Catch ex As Exception
-            Str.Close()
+            ' Str is still Nothing here: the create failed, so there is nothing to close.
             File.Delete(HoldPath)
             Str = File.Create(HoldPath, 1024)
         End Try

@@ -568,9 +568,9 @@ Restart:
         If Not e.Data.GetDataPresent(DataFormats.FileDrop) Then
             e.Effect = DragDropEffects.None
         Else
-            ' Copy is chosen only when this key-state bit is set and the source allows copying.
-            ' Otherwise Effect keeps the value it already had.
-            If (e.KeyState And 131072) = 131072 AndAlso (e.AllowedEffect And DragDropEffects.Copy) = DragDropEffects.Copy Then
+            ' Copy is chosen only when Ctrl is held (key-state bit 8) and the source allows
+            ' copying. Otherwise Effect keeps the value it already had.
+            If (e.KeyState And 8) = 8 AndAlso (e.AllowedEffect And DragDropEffects.Copy) = DragDropEffects.Copy Then
                 e.Effect = DragDropEffects.Copy
             End If
         End If

@@ -195,7 +195,7 @@ Partial Public Class Form1
         ofSett.Filter = rs.GetString("ofSett.Filter")
 
         ofd.Filter = rs.GetString("ofd.Filter")
-        ofd.Title = rs.GetString("of.Title")
+        ofd.Title = rs.GetString("ofd.Title")
         sfd.Filter = rs.GetString("sfd.Filter")
         sfd.Title = rs.GetString("sfd.Title")
     End Sub
@@ -241,6 +241,8 @@ Partial Public Class Form1
             ' language.
             Thread.CurrentThread.CurrentUICulture = currentCulture 'BG
             Thread.CurrentThread.CurrentCulture = currentCulture
+            ' Saved at once, so the next start opens in this language.
+            SavePrefs()
         End If
     End Sub
     Private Sub mnuLang_Invariant_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuLang_Invariant.Click
@@ -252,6 +254,7 @@ Partial Public Class Form1
             TranslateUI(currentCulture)
             Thread.CurrentThread.CurrentUICulture = currentCulture
             Thread.CurrentThread.CurrentCulture = currentCulture
+            SavePrefs()
         End If
     End Sub
 #End Region
@@ -406,6 +409,17 @@ Partial Public Class Form1
 #End Region
 
 #Region " CheckForUpdates "
+    ''' <summary>
+    ''' Sets WebSite from the appSettings key "WebSite" of FindFile.exe.config, or from the
+    ''' environment variable FINDFILE_WEBSITE when that is set; the version file is
+    ''' WebSite &amp; "version.txt". Called from Sub New.
+    ''' </summary>
+    Friend Sub LoadWebSettings()
+        WebSite = Environment.GetEnvironmentVariable("FINDFILE_WEBSITE")
+        If WebSite = "" Then WebSite = System.Configuration.ConfigurationManager.AppSettings("WebSite")
+        downloadPath = WebSite & "version.txt"
+    End Sub
+
     ''' <summary>
     ''' HasNewVersion returns Nothing both when no newer version exists and when the check fails. A
     ''' network error is therefore reported with the same "no update" message.

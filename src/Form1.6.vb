@@ -27,6 +27,8 @@ Partial Public Class Form1
         FileDate = Date.Today
         RESET = False
         mJustFinished = False
+        Me.OptimizedSrch = False
+        TempPath = Me.lblSpath.Text
         NumOfFiles = 0
         ' FoundPattern is passed here as the numeric format string for the count.
         lblNum.Text = NumOfFiles.ToString(FoundPattern)
@@ -90,6 +92,9 @@ Partial Public Class Form1
             vSB.Remove(vSB.Length - 4, 4)
             FindWhat = vSB.ToString
         Else
+            ' As in Find_Optimized, a count left from an earlier multi-pattern search must not send
+            ' this single-pattern search down the multi-pattern path.
+            mUserPatternsCount = 0
             If Path.HasExtension(FindWhat) Then
                 If FindWhat.IndexOf("*") > -1 Then
                     FullFindWhat = FindWhat
@@ -116,7 +121,7 @@ Partial Public Class Form1
         End If
 
         If cboFindStr.Text = "" Then
-            lblsize.Text = GetResourceString("msgAllFiles") & TempPath & "' ..."
+            lblsize.Text = GetResourceString("msgAllFiles") & " '" & TempPath & "' ..."
         Else
             lblsize.Text = GetResourceString("msgFileSearch") & " '" & FindWhat & "' -> '" & TempPath & "' ..."
         End If
@@ -159,18 +164,6 @@ Partial Public Class Form1
         ManagePath = ""
         Windows.Forms.Application.DoEvents()
 
-        Dim myRWH As RegisteredWaitHandle = Nothing
-        Dim myEWH As New AutoResetEvent(False)
-        ' The AutoResetEvent is signalled right after registration, so WaitCallBProc runs once on
-        ' a thread-pool thread. Timeout.Infinite means it never fires on a timeout, and the event
-        ' resets after that single wait, so the callback runs again only if the event is signalled
-        ' again.
-        myRWH = ThreadPool.RegisterWaitForSingleObject(myEWH, _
-            New WaitOrTimerCallback(AddressOf WaitCallBProc), _
-            myRWH, Timeout.Infinite, False)
-        myEWH.Set()
-
-
         lblSpath.ContextMenu = Nothing
 
 
@@ -204,6 +197,19 @@ Partial Public Class Form1
         popUp = False
         AutoSelect = False
         Windows.Forms.Application.DoEvents()
+
+        ' The worker starts only now that the list, UsedPaths and stopSrch are reset.
+        Dim myRWH As RegisteredWaitHandle = Nothing
+        Dim myEWH As New AutoResetEvent(False)
+        ' The AutoResetEvent is signalled right after registration, so WaitCallBProc runs once on
+        ' a thread-pool thread. Timeout.Infinite means it never fires on a timeout, and
+        ' executeOnlyOnce ends the registration after that single wait (state is still Nothing
+        ' here, so WaitCallBProc cannot unregister it; under Mono a registration holds a pool
+        ' thread until it ends).
+        myRWH = ThreadPool.RegisterWaitForSingleObject(myEWH, _
+            New WaitOrTimerCallback(AddressOf WaitCallBProc), _
+            myRWH, Timeout.Infinite, True)
+        myEWH.Set()
     End Sub
 #End Region
 
@@ -371,7 +377,7 @@ Partial Public Class Form1
         ' When indexing is on, stored results for the same key are listed before the live search
         ' is started below. The index is loaded lazily the first time it is needed.
         If GP.IndexSearches Then
-            If IXS Is Nothing Then LoadIndex()
+            If IXS Is Nothing Then LoadIndex() : IXS.MaximumCount = GP.MaxIndexed
             If IXS.ContainsSearch(GetKey()) Then
                 Dim s() As String = IXS.Find(GetKey())
                 If s IsNot Nothing AndAlso s.Length > 0 Then
@@ -387,7 +393,7 @@ Partial Public Class Form1
         myRWH = ThreadPool.RegisterWaitForSingleObject( _
             myEWH, _
             New WaitOrTimerCallback(AddressOf Switch), _
-            myRWH, -1, False)
+            myRWH, -1, True)
         myEWH.Set()
 
         mnuEdit_Hold.Enabled = False
@@ -419,7 +425,7 @@ Partial Public Class Form1
             Dim i As Integer
             ' Trimming only starts once the history holds more than 3000 entries. Any exception is
             ' shown in the status label and ends AddItem.
-            If cboFindStr.Items.Count > 3000 Then For i = 500 To 3000 : cboFindStr.Items.RemoveAt(i) : Next : cboFindStr.Refresh()
+            If cboFindStr.Items.Count > 3000 Then For i = cboFindStr.Items.Count - 1 To 500 Step -1 : cboFindStr.Items.RemoveAt(i) : Next : cboFindStr.Refresh()
             If Not NewText = "" Then
                 ' The duplicate check uses the trimmed text, and new entries go to index 0, so the
                 ' newest term is listed first. With SLet on, a term is stored only when the box
@@ -488,7 +494,8 @@ Partial Public Class Form1
     Private Sub MenuItem15_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuHelp_About.Click
         Me.MoverActivate = False
         Dim about As New frmAbout(Me.currentCulture)
-        If about.ShowDialog = DialogResult.OK Then MoverActivate = True
+        about.ShowDialog()
+        MoverActivate = True
     End Sub
 #End Region
 

@@ -69,11 +69,11 @@ Partial Public Class Form1
                             item.ForeColor = Color.CornflowerBlue
                             ExactWord = False
                         End If
-                        ' This drops the trailing separator, unlike the per-folder overloads.
-                        ' Example: "C:\Docs\a.txt" gives "C:\Docs", and "C:\a.txt" gives "C:",
-                        ' which at two characters becomes "Drive C:\".
-                        Dim ccp As String = CStr(.FullName).Substring(0, .FullName.LastIndexOf(System.IO.Path.DirectorySeparatorChar))
-                        If ccp.Length = 2 Then ccp = "Drive " & CStr(ccp) & System.IO.Path.DirectorySeparatorChar
+                        ' This keeps the trailing separator, as the per-folder overloads do, since
+                        ' the readers join the folder column and the name. Example:
+                        ' "C:\Docs\a.txt" gives "C:\Docs\", and "C:\a.txt" gives "Drive C:\".
+                        Dim ccp As String = CStr(.FullName).Substring(0, .FullName.LastIndexOf(System.IO.Path.DirectorySeparatorChar) + 1)
+                        If ccp.Length <= 3 Then ccp = "Drive " & CStr(ccp)
 
                         If (System.IO.File.GetAttributes(.FullName) And FileAttributes.Hidden) = FileAttributes.Hidden Then
                             item.ForeColor = GP.HFC
@@ -128,8 +128,8 @@ Partial Public Class Form1
                             item.ForeColor = Color.CornflowerBlue
                             ExactWord = False
                         End If
-                        Dim ccp As String = CStr(.FullName).Substring(0, .FullName.LastIndexOf(System.IO.Path.DirectorySeparatorChar))
-                        If ccp.Length = 2 Then ccp = "Drive " & CStr(ccp) & System.IO.Path.DirectorySeparatorChar
+                        Dim ccp As String = CStr(.FullName).Substring(0, .FullName.LastIndexOf(System.IO.Path.DirectorySeparatorChar) + 1)
+                        If ccp.Length <= 3 Then ccp = "Drive " & CStr(ccp)
 
                         If (System.IO.File.GetAttributes(.FullName) And FileAttributes.Hidden) = FileAttributes.Hidden Then
                             item.ForeColor = GP.HFC
@@ -206,8 +206,8 @@ Partial Public Class Form1
                                 item_.ForeColor = Color.CornflowerBlue
                                 ExactWord = False
                             End If
-                            Dim ccp As String = CStr(.FullName).Substring(0, .FullName.LastIndexOf(System.IO.Path.DirectorySeparatorChar))
-                            If ccp.Length = 2 Then ccp = "Drive " & CStr(ccp) & System.IO.Path.DirectorySeparatorChar
+                            Dim ccp As String = CStr(.FullName).Substring(0, .FullName.LastIndexOf(System.IO.Path.DirectorySeparatorChar) + 1)
+                            If ccp.Length <= 3 Then ccp = "Drive " & CStr(ccp)
 
                             If (System.IO.File.GetAttributes(.FullName) And FileAttributes.Hidden) = FileAttributes.Hidden Then
                                 item_.ForeColor = GP.HFC
@@ -257,8 +257,8 @@ Partial Public Class Form1
                                 item_.ForeColor = Color.CornflowerBlue
                                 ExactWord = False
                             End If
-                            Dim ccp As String = CStr(.FullName).Substring(0, .FullName.LastIndexOf(System.IO.Path.DirectorySeparatorChar))
-                            If ccp.Length = 2 Then ccp = "Drive " & CStr(ccp) & System.IO.Path.DirectorySeparatorChar
+                            Dim ccp As String = CStr(.FullName).Substring(0, .FullName.LastIndexOf(System.IO.Path.DirectorySeparatorChar) + 1)
+                            If ccp.Length <= 3 Then ccp = "Drive " & CStr(ccp)
 
                             If (System.IO.File.GetAttributes(.FullName) And FileAttributes.Hidden) = FileAttributes.Hidden Then
                                 item_.ForeColor = GP.HFC
@@ -387,6 +387,8 @@ Partial Public Class Form1
         End If
 
         Dim File As FileInfo
+        ' Several search tasks run this at once, so the folder's list is local to each call.
+        Dim sFileList As String()
 
         Try
             Try
@@ -417,7 +419,7 @@ Partial Public Class Form1
                         With File
                             item = New ListViewItem(.Name)
 
-                            SyncLock item
+                            SyncLock lvFiles
 
                                 Dim strNoExtension As String = IO.Path.GetFileNameWithoutExtension(.Name)
 
@@ -449,7 +451,7 @@ Partial Public Class Form1
                                 ' names follow that culture. The top-level listing uses
                                 ' ToLongDateString instead.
                                 item.SubItems.Add(.LastWriteTime.ToString("dd/MMMM/yyyy", currentCulture))
-                                lvFiles.Items.Add(item)
+                                AddFoundItem(item)
 
                                 NumOfFiles += 1
 
@@ -490,6 +492,7 @@ Partial Public Class Form1
         End If
 
         Dim File As FileInfo
+        Dim sFileList As String()
 
         Try
             Try
@@ -513,7 +516,7 @@ Partial Public Class Form1
                         With File
                             item = New ListViewItem(.Name)
 
-                            SyncLock item
+                            SyncLock lvFiles
 
                                 Dim strNoExtension As String = IO.Path.GetFileNameWithoutExtension(.Name)
 
@@ -539,7 +542,7 @@ Partial Public Class Form1
                                 item.SubItems.Add(Dirp.ToString)
                                 item.SubItems.Add(FormatSize(.Length))
                                 item.SubItems.Add(.LastWriteTime.ToString("dd/MMMM/yyyy", currentCulture))
-                                lvFiles.Items.Add(item)
+                                AddFoundItem(item)
 
                                 NumOfFiles += 1
 

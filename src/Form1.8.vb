@@ -102,7 +102,7 @@ Partial Public Class Form1
                 DirsPerThread = SubDirsCOunt \ ThreadNum_25
                 RemainingTh = SubDirsCOunt Mod ThreadNum_25
                 pb.Maximum = 260
-                FillPathsCollection(path)
+                FillSubPathsCollection(path)
                 temThredNum = ThreadNum_25
                 FillTaskInfos_25(path)
             Else
@@ -134,7 +134,7 @@ Partial Public Class Form1
                     DirsPerThread = SubDirsCOunt \ ThreadNum_25
                     RemainingTh = SubDirsCOunt Mod ThreadNum_25
                     pb.Maximum = 260
-                    FillPathsCollection(path)
+                    FillSubPathsCollection(path)
                     temThredNum = ThreadNum_25
                     FillTaskInfos_25(path)
                 Else
@@ -176,7 +176,7 @@ Partial Public Class Form1
                         DirsPerThread = SubDirsCOunt \ ThreadNum_25
                         RemainingTh = SubDirsCOunt Mod ThreadNum_25
                         pb.Maximum = 260
-                        FillPathsCollection(path)
+                        FillSubPathsCollection(path)
                         temThredNum = ThreadNum_25
                         FillTaskInfos_25(path)
                     Else
@@ -225,7 +225,7 @@ Partial Public Class Form1
                             DirsPerThread = SubDirsCOunt \ ThreadNum_25
                             RemainingTh = SubDirsCOunt Mod ThreadNum_25
                             pb.Maximum = 260
-                            FillPathsCollection(path)
+                            FillSubPathsCollection(path)
                             temThredNum = ThreadNum_25
                             FillTaskInfos_25(path)
                         Else
@@ -281,7 +281,7 @@ Partial Public Class Form1
                                 DirsPerThread = SubDirsCOunt \ ThreadNum_25
                                 RemainingTh = SubDirsCOunt Mod ThreadNum_25
                                 pb.Maximum = 260
-                                FillPathsCollection(path)
+                                FillSubPathsCollection(path)
                                 temThredNum = ThreadNum_25
                                 FillTaskInfos_25(path)
                             Else
@@ -347,7 +347,7 @@ Partial Public Class Form1
                                     DirsPerThread = SubDirsCOunt \ ThreadNum_25
                                     RemainingTh = SubDirsCOunt Mod ThreadNum_25
                                     pb.Maximum = 260
-                                    FillPathsCollection(path)
+                                    FillSubPathsCollection(path)
                                     temThredNum = ThreadNum_25
                                     FillTaskInfos_25(path)
                                 Else
@@ -462,7 +462,7 @@ Partial Public Class Form1
                 DirsPerThread = SubDirsCOunt \ ThreadNum_25
                 RemainingTh = SubDirsCOunt Mod ThreadNum_25
                 pb.Maximum = 260
-                FillPathsCollection(path)
+                FillSubPathsCollection(path)
                 temThredNum = ThreadNum_25
                 FillTaskInfos_25(path)
             Else
@@ -486,7 +486,7 @@ Partial Public Class Form1
                     DirsPerThread = SubDirsCOunt \ ThreadNum_25
                     RemainingTh = SubDirsCOunt Mod ThreadNum_25
                     pb.Maximum = 260
-                    FillPathsCollection(path)
+                    FillSubPathsCollection(path)
                     temThredNum = ThreadNum_25
                     FillTaskInfos_25(path)
                 Else
@@ -519,7 +519,7 @@ Partial Public Class Form1
                         DirsPerThread = SubDirsCOunt \ ThreadNum_25
                         RemainingTh = SubDirsCOunt Mod ThreadNum_25
                         pb.Maximum = 260
-                        FillPathsCollection(path)
+                        FillSubPathsCollection(path)
                         temThredNum = ThreadNum_25
                         FillTaskInfos_25(path)
                     Else
@@ -559,7 +559,7 @@ Partial Public Class Form1
                             DirsPerThread = SubDirsCOunt \ ThreadNum_25
                             RemainingTh = SubDirsCOunt Mod ThreadNum_25
                             pb.Maximum = 260
-                            FillPathsCollection(path)
+                            FillSubPathsCollection(path)
                             temThredNum = ThreadNum_25
                             FillTaskInfos_25(path)
                         Else
@@ -606,7 +606,7 @@ Partial Public Class Form1
                                 DirsPerThread = SubDirsCOunt \ ThreadNum_25
                                 RemainingTh = SubDirsCOunt Mod ThreadNum_25
                                 pb.Maximum = 260
-                                FillPathsCollection(path)
+                                FillSubPathsCollection(path)
                                 temThredNum = ThreadNum_25
                                 FillTaskInfos_25(path)
                             Else
@@ -663,7 +663,7 @@ Partial Public Class Form1
                                     DirsPerThread = SubDirsCOunt \ ThreadNum_25
                                     RemainingTh = SubDirsCOunt Mod ThreadNum_25
                                     pb.Maximum = 260
-                                    FillPathsCollection(path)
+                                    FillSubPathsCollection(path)
                                     temThredNum = ThreadNum_25
                                     FillTaskInfos_25(path)
                                 Else

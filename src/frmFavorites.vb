@@ -25,7 +25,7 @@ Public Class frmFavorites
             lvFav.SelectedItems(0).Remove()
             ChangedFlag = True
         Catch ex As Exception
-            MsgBox(Me, ex.Message)
+            MessageBox.Show(Me, ex.Message)
         End Try
     End Sub
 

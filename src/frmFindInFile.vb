@@ -168,7 +168,8 @@ Public Class frmFindInFile
 		End If
 		
 		If chbIC.Checked Then
-			aSearchT = aSearchT.ToLower
+			' RegexOptions.IgnoreCase below does the case folding; lower-casing the pattern would
+			' change escapes such as \D or \W.
 			
 			If aSearchT <> "" Then 
 				String.Intern(aSearchT)

@@ -163,6 +163,8 @@ Public Class frmJoin
             td.Files = s
             td.Output = txtOut.Text
             td.DeleteSources = chbDel.Checked
+            ' A second join in the same dialog starts its progress from the total again.
+            pCount = 0
             ' The wait uses an infinite timeout and is not one-shot, so the Set below runs
             ' SplitPROC once on a thread-pool thread with timedout False; the callback unregisters
             ' the handle itself.
@@ -183,21 +185,25 @@ Public Class frmJoin
         Dim td As ThreadData = CType(sender, ThreadData)
         ' While join is True, closing the form is cancelled and the form is minimised instead.
         join = True
-        Text = GetResourceString("dlgJoinTitle#02", cc)
-        chbDel.Enabled = False
+        ' This runs on a pool thread, so the dialog is changed only through Invoke, on its own
+        ' thread (JoinStarted, ShowJoinError, JoinDone, Join_Progress).
+        Invoke(New MethodInvoker(AddressOf JoinStarted))
 
         AddHandler JoinFile.Progress, AddressOf Join_Progress
+        Dim joined As Boolean = False
         Try
             JoinFile.BufferSize = 2048
             JoinFile.Join(td.Output, td.Files)
+            joined = True
 
         Catch exc As Exception
-            MessageBox.Show(Me, exc.Message)
+            Invoke(New JoinErrorHandler(AddressOf ShowJoinError), exc)
 
         End Try
 
         Try
-            If td.DeleteSources Then
+            ' The parts are kept when the join failed.
+            If td.DeleteSources AndAlso joined Then
                 For Each f As String In td.Files
                     IO.File.Delete(f)
                 Next
@@ -210,33 +216,58 @@ Public Class frmJoin
         If Not timedout Then
             If Not (td.Handle Is Nothing) Then
                 td.Handle.Unregister(Nothing)
-                pb.Value = pb.Maximum
-                MessageBox.Show(Me, GetResourceString("dlgJoinSuccess", cc), _
-                    GetResourceString("dlgJoinTitle#01", cc), MessageBoxButtons.OK, MessageBoxIcon.Information)
-                join = False
-
-
-                If chbDel.Checked = True Then
-                    RaiseEvent DeleteFilesFromList(Me, EventArgs.Empty)
-                    ' The .bat file that sits beside the output is removed, e.g. "C:\x\movie.avi"
-                    ' gives "C:\x\movie.bat".
-                    txtOut.Text = IO.Path.ChangeExtension(txtOut.Text, ".bat")
-                    If (IO.File.Exists(txtOut.Text)) Then
-                        IO.File.Delete(txtOut.Text)
-                    End If
-                    Me.Close()
-                Else
-                    btnCancel.Enabled = True
-                    btnJoin.Enabled = True
-                    chbDel.Enabled = True
-                    pb.Value = 0
-                    Text = GetResourceString("dlgJoinTitle#01", cc)
-
-                End If
+                Invoke(New JoinDoneHandler(AddressOf JoinDone), joined)
             End If
         End If
     End Sub
+
+    Private Delegate Sub JoinErrorHandler(ByVal exc As Exception)
+    Private Delegate Sub JoinDoneHandler(ByVal joined As Boolean)
+
+    Private Sub JoinStarted()
+        Text = GetResourceString("dlgJoinTitle#02", cc)
+        chbDel.Enabled = False
+    End Sub
+
+    Private Sub ShowJoinError(ByVal exc As Exception)
+        MessageBox.Show(Me, exc.Message)
+    End Sub
+
+    ''' <summary>
+    ''' The end of a join, on the dialog's thread. joined is False when the join failed.
+    ''' </summary>
+    Private Sub JoinDone(ByVal joined As Boolean)
+        If joined Then
+            pb.Value = pb.Maximum
+            MessageBox.Show(Me, GetResourceString("dlgJoinSuccess", cc), _
+                GetResourceString("dlgJoinTitle#01", cc), MessageBoxButtons.OK, MessageBoxIcon.Information)
+        End If
+        join = False
+
+
+        If chbDel.Checked = True AndAlso joined Then
+            RaiseEvent DeleteFilesFromList(Me, EventArgs.Empty)
+            ' The .bat file that sits beside the output is removed, e.g. "C:\x\movie.avi"
+            ' gives "C:\x\movie.bat".
+            txtOut.Text = IO.Path.ChangeExtension(txtOut.Text, ".bat")
+            If (IO.File.Exists(txtOut.Text)) Then
+                IO.File.Delete(txtOut.Text)
+            End If
+            Me.Close()
+        Else
+            btnCancel.Enabled = True
+            btnJoin.Enabled = True
+            chbDel.Enabled = True
+            pb.Value = 0
+            Text = GetResourceString("dlgJoinTitle#01", cc)
+
+        End If
+    End Sub
     Private Sub Join_Progress(ByVal sender As Object, ByVal p As Long)
+        If InvokeRequired Then
+            Invoke(New JoinFile.ProgressEventHandler(AddressOf Join_Progress), sender, p)
+            Return
+        End If
         ' The first event carries the total size and sets the bar's range. Every later event is an
         ' increment added to it.
         If pCount = 0 Then

@@ -10,6 +10,8 @@ Public Class frmSizeCalculator
 
         'This call is required by the Windows Form Designer.
         Me.InitializeComponent()
+        ' Set before the first calculation, so the first display already uses it.
+        mPrecision = 5
         Try
             ' Setting Value raises ValueChanged, which recalculates too. A value outside the
             ' control's range throws, is swallowed here, and leaves the text boxes unchanged.
@@ -18,9 +20,6 @@ Public Class frmSizeCalculator
         Catch ex As Exception
         End Try
 
-        ' ClaculateSizes already ran above with the default of 4 decimals, so this precision only
-        ' takes effect on the next recalculation.
-        mPrecision = 5
         TranslateUI(culture)
 
     End Sub
@@ -31,13 +30,13 @@ Public Class frmSizeCalculator
 
         'This call is required by the Windows Form Designer.
         Me.InitializeComponent()
+        mPrecision = aDecimalPrecision
         Try
             nudSize.Value = aBytes
             ClaculateSizes(aBytes)
         Catch ex As Exception
         End Try
 
-        mPrecision = aDecimalPrecision
 
     End Sub
 

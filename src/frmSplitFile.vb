@@ -93,7 +93,7 @@ Public Class frmSplitFile
             nudPsize.Value = nudPsize.Maximum / 2
             nudParts.Value = 2
         End Try
-        txtOut.Text = Environment.GetFolderPath(Environment.SpecialFolder.Desktop) & "\Parts"
+        txtOut.Text = IO.Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.Desktop), "Parts")
         Me.Text &= " - " & fi.Name
         lblSize.Text = Form1.FormatSize(fi.Length)
         ' "%1" in the translated label is replaced with the file name.
@@ -139,7 +139,11 @@ Public Class frmSplitFile
             nudParts.Value = nudParts.Minimum
             Exit Sub
         End Try
-        dat.PartSize = nudPsize.Value
+        ' Rounded up, so the parts never outnumber nudParts.
+        dat.PartSize = Decimal.Ceiling(nudPsize.Value)
+        ' A second split in the same dialog starts its progress from the total again.
+        pCount = 0
+        pb.Value = 0
         ' Runs SplitPROC on a thread-pool thread when AllDone is signalled. The infinite timeout
         ' means timedout always arrives as False.
         dat.Handle = ThreadPool.RegisterWaitForSingleObject(AllDone, AddressOf SplitPROC, dat, Timeout.Infinite, False)
@@ -156,42 +160,70 @@ Public Class frmSplitFile
 
         ' While this is set, closing is cancelled and the form is minimized instead.
         split = True
-        Me.Text = GetString("Split.Splitting", c)
+        ' This runs on a pool thread, so the dialog is changed only through Invoke, on its own
+        ' thread (SetTitle, ReportError, SplitDone, Split_Progress).
+        Me.Invoke(New SplitStepHandler(AddressOf SetTitle), "Split.Splitting", False)
         SplitFile.WriteBatchFile = dat.CreateBatch
         ' The handler is removed after the split, so each run attaches exactly one.
         AddHandler SplitFile.Progress, AddressOf Split_Progress
-        SplitFile.Split(dat.File, dat.Output, dat.PartSize)
+        Dim done As Boolean = False
         Try
+            SplitFile.Split(dat.File, dat.Output, dat.PartSize)
+            done = True
             If dat.DeleteSource Then
                 IO.File.Delete(dat.File)
             End If
         Catch ex As Exception
-            ' A failed delete is reported, not rethrown, so the dialog still resets below.
-            Dim er As New ErrorReprt(Me, ex, GetString("msgUnexpectedError", c), c)
+            ' A failed split or delete is reported, not rethrown, so the dialog still resets below.
+            ' After a failed split the source is kept.
+            Me.Invoke(New ErrorHandler(AddressOf ReportError), ex)
         End Try
 
         RemoveHandler SplitFile.Progress, AddressOf Split_Progress
 
         If timedout = False AndAlso dat.Handle IsNot Nothing Then
             dat.Handle.Unregister(Nothing)
-
-            MessageBox.Show(Me, GetString("Split.OK", c), GetString("Split.Split", c), MessageBoxButtons.OK, MessageBoxIcon.Information)
-            btnCancel.Enabled = True
-            ckbDel.Enabled = True
-            chbBatch.Enabled = True
-            split = False
-            ' After the source is deleted, splitting again stays off and the owner is told.
-            If Not ckbDel.Checked Then
-                btnSplit.Enabled = True
-            Else
-                btnSplit.Enabled = False
-                RaiseEvent DeleteSource()
-            End If
-            Me.Text = GetString("Split.Split", c)
+            Me.Invoke(New SplitStepHandler(AddressOf SplitDone), "Split.OK", done)
         End If
     End Sub
 
+    Private Delegate Sub SplitStepHandler(ByVal key As String, ByVal done As Boolean)
+    Private Delegate Sub ErrorHandler(ByVal ex As Exception)
+
+    Private Sub SetTitle(ByVal key As String, ByVal done As Boolean)
+        Me.Text = GetString(key, c)
+    End Sub
+
+    Private Sub ReportError(ByVal ex As Exception)
+        Dim er As New ErrorReprt(Me, ex, GetString("msgUnexpectedError", c), c)
+    End Sub
+
+    ''' <summary>
+    ''' The end of a split, on the dialog's thread. done is False when the split itself failed.
+    ''' </summary>
+    Private Sub SplitDone(ByVal key As String, ByVal done As Boolean)
+        If done Then
+            MessageBox.Show(Me, GetString(key, c), GetString("Split.Split", c), MessageBoxButtons.OK, MessageBoxIcon.Information)
+        End If
+        btnCancel.Enabled = True
+        ckbDel.Enabled = True
+        chbBatch.Enabled = True
+        split = False
+        ' After the source is deleted, splitting again stays off and the owner is told.
+        If Not ckbDel.Checked OrElse IO.File.Exists(mFile) Then
+            btnSplit.Enabled = True
+        Else
+            btnSplit.Enabled = False
+            RaiseEvent DeleteSource()
+        End If
+        Me.Text = GetString("Split.Split", c)
+    End Sub
+
     Private Sub Split_Progress(ByVal sender As Object, ByVal p As Long)
+        If Me.InvokeRequired Then
+            Me.Invoke(New SplitFile.ProgressEventHandler(AddressOf Split_Progress), sender, p)
+            Return
+        End If
         ' The first report carries the total for the progress bar, and later reports are added to
         ' it. The buttons go off from the first report on.
         If pCount = 0 Then

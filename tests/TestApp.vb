@@ -1,6 +1,6 @@
-<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
-
 Imports System.Threading
+
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
 
 ''' <summary>
 ''' Runs the program's own start in a test: a private application-data folder, Form1 built as Main
