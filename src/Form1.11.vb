@@ -130,7 +130,7 @@ Partial Public Class Form1
     Public Sub WaitProc(ByVal state As Object, ByVal timedOut As Boolean)
         ' A stop requested before this task starts resets the bar and re-enables the GUI without
         ' scanning anything.
-        If stopSrch Then pb.Value = 0 : EnableGUI() : Exit Sub
+        If stopSrch Then OnUI(Sub() pb.Value = 0) : EnableGUI() : Exit Sub
         Dim Task As TaskInfo
         Task = state
         Dim rIndex As Integer
@@ -145,7 +145,7 @@ Partial Public Class Form1
                         ' The bar only advances while the result stays within Maximum. Setting
                         ' ProgressBar.Value above Maximum throws. For example, with Maximum 100
                         ' and Value 98, the +5 is skipped.
-                        If pb.Maximum >= pb.Value + 5 Then pb.Value += 5
+                        OnUI(Sub() If pb.Maximum >= pb.Value + 5 Then pb.Value += 5)
                         If stopSrch Then EnableGUI() : Exit Sub
                         If mUserPatternsCount > 0 Then
                             GetDirs_MultiPattern(Paths.Item(.iStartPIndex))
@@ -158,10 +158,10 @@ Partial Public Class Form1
                         ' below, so EnableGUI cannot run while a task still adds rows. Up to 35
                         ' tasks count at once, hence Interlocked.
                         Interlocked.Increment(EnableNum)
-                        If pb.Maximum >= pb.Value + 5 Then pb.Value += 5
+                        OnUI(Sub() If pb.Maximum >= pb.Value + 5 Then pb.Value += 5)
                     End If
                 Else
-                    If pb.Maximum >= pb.Value + 5 Then pb.Value += 5
+                    OnUI(Sub() If pb.Maximum >= pb.Value + 5 Then pb.Value += 5)
                     For i = .iStartPIndex To .iEndPIndex
                         If Paths.Count > i Then
 
@@ -176,11 +176,11 @@ Partial Public Class Form1
                         If stopSrch Then EnableGUI() : Exit Sub
                     Next
                     Interlocked.Increment(EnableNum)
-                    If pb.Maximum >= pb.Value + 5 Then pb.Value += 5
+                    OnUI(Sub() If pb.Maximum >= pb.Value + 5 Then pb.Value += 5)
                 End If
                 If stopSrch Then EnableGUI() : Exit Sub
                 If Not timedOut And Not .Handle Is Nothing Then
-                    lvFiles.EndUpdate()
+                    OnUI(AddressOf lvFiles.EndUpdate)
                     ' Releases the wait registration once the task's work is done.
                     .Handle.Unregister(Nothing)
                 End If

@@ -76,6 +76,12 @@ Partial Public Class Form1
     ''' <summary>Set by the "don't show" box of the multi-delete confirmation.</summary>
     Private NoMultiDeleteWarning As Boolean
 
+    ''' <summary>Tells the user that no file is selected, as ViewFile does.</summary>
+    Private Sub ShowNoFileSelected()
+        MessageBox.Show(Me.GetResourceString("msgNoSelFile"), Me.GetResourceString("msgNoSelFileTitle"), _
+            MessageBoxButtons.OK, MessageBoxIcon.Information)
+    End Sub
+
     ''' <summary>
     ''' Shows the recent programs in File > Open With and in the context menu's Open With: one item
     ''' per stored program, named by its description (or its file name). The other items, and the
@@ -158,8 +164,7 @@ Partial Public Class Form1
     Private Sub cmnuOpenWithMulti_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmnuOpenWithMulti.Click
         Dim aFiles() As ListFileInfo = Me.GetSelectedFiles()
         If aFiles Is Nothing Then
-            MessageBox.Show(Me.GetResourceString("msgNoSelFile"), Me.GetResourceString("msgNoSelFileTitle"), _
-                MessageBoxButtons.OK, MessageBoxIcon.Information)
+            Me.ShowNoFileSelected()
             Exit Sub
         End If
         Dim f As New frmOpenMulti(aFiles, Me.currentCulture)
@@ -201,8 +206,7 @@ Partial Public Class Form1
     Private Sub cmnuDelMulti_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmnuDelMulti.Click
         Dim aFiles() As ListFileInfo = Me.GetSelectedFiles()
         If aFiles Is Nothing Then
-            MessageBox.Show(Me.GetResourceString("msgNoSelFile"), Me.GetResourceString("msgNoSelFileTitle"), _
-                MessageBoxButtons.OK, MessageBoxIcon.Information)
+            Me.ShowNoFileSelected()
             Exit Sub
         End If
         If Not Me.NoMultiDeleteWarning Then
@@ -243,8 +247,7 @@ Partial Public Class Form1
     Private Sub TransferFiles(ByVal aMove As Boolean)
         Dim aFiles() As ListFileInfo = Me.GetSelectedFiles()
         If aFiles Is Nothing Then
-            MessageBox.Show(Me.GetResourceString("msgNoSelFile"), Me.GetResourceString("msgNoSelFileTitle"), _
-                MessageBoxButtons.OK, MessageBoxIcon.Information)
+            Me.ShowNoFileSelected()
             Exit Sub
         End If
         ' DoEvents below lets the menus run again while a transfer is going.
@@ -346,8 +349,7 @@ Partial Public Class Form1
     ''' </summary>
     Private Sub ShowInFolder(ByVal aFile As String)
         If aFile = "" Then
-            MessageBox.Show(Me.GetResourceString("msgNoSelFile"), Me.GetResourceString("msgNoSelFileTitle"), _
-                MessageBoxButtons.OK, MessageBoxIcon.Information)
+            Me.ShowNoFileSelected()
             Exit Sub
         End If
         Try
@@ -363,8 +365,7 @@ Partial Public Class Form1
 
     Private Sub cmnuStartConsole_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmnuStartConsole.Click
         If Me.ManagePath = "" Then
-            MessageBox.Show(Me.GetResourceString("msgNoSelFile"), Me.GetResourceString("msgNoSelFileTitle"), _
-                MessageBoxButtons.OK, MessageBoxIcon.Information)
+            Me.ShowNoFileSelected()
             Exit Sub
         End If
         Me.StartConsole(Path.GetDirectoryName(Me.ManagePath))

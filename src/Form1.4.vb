@@ -11,13 +11,20 @@ Partial Public Class Form1
 
 #Region " Switch "
     ''' <summary>
-    ''' The optimized search on a thread-pool thread (Find_Optimized registers it with a one-shot
+    ''' Starts the optimized search (Find_Optimized registers it on the thread pool with a one-shot
     ''' event). It splits TempPath into tasks with one of the SplitSrchPath methods: with automatic
     ''' thread control SplitSrchPath35, which picks 3 to 35 threads from the folder counts; otherwise
     ''' the largest one that does not exceed MaxThreads. There is no SplitSrchPath25, so 25 uses
     ''' SplitSrchPath20, the largest that stays within 25 threads. state is not used.
     ''' </summary>
     Private Sub Switch(ByVal state As Object, ByVal timedOut As Boolean)
+        ' The split, the queues and the pools change the progress bar and the path label, so they
+        ' run on the window's thread (see FillThreadPool35); the tasks they start run on the pool.
+        If Me.InvokeRequired Then
+            Dim searchNo As Integer = mSearchNo
+            OnUI(Sub() If searchNo = mSearchNo Then Switch(state, timedOut))
+            Exit Sub
+        End If
         Try
             If GP.AutoThreadControl Then
                 SplitSrchPath35(TempPath)
@@ -47,17 +54,37 @@ Partial Public Class Form1
 
 #Region " Enable GUI "
     ''' <summary>
+    ''' The number of the search that runs or ran last (Find and Find_Optimized count it).
+    ''' </summary>
+    Private mSearchNo As Integer
+
+    ''' <summary>
+    ''' Runs a change to the window's controls on the window's thread. The search tasks run on pool
+    ''' threads, and under Mono two threads that change controls at once corrupt libgdiplus.
+    ''' Changes from a pool thread are queued in order; after the window is gone they are dropped.
+    ''' </summary>
+    Private Sub OnUI(ByVal change As MethodInvoker)
+        If Me.InvokeRequired Then
+            Try
+                If Not Me.IsDisposed Then Me.BeginInvoke(change)
+            Catch ex As InvalidOperationException
+            End Try
+        Else
+            change()
+        End If
+    End Sub
+
+    ''' <summary>
     ''' Restores the window after an optimized search. The pool threads call it when the last task
     ''' ends or a stop is seen, Stop and Reset call it on the window's thread, so it may run several
-    ''' times for one search: it always runs on the window's thread, and only the first call after
-    ''' a search that ran to its end stores that search in the index (GP.IndexSearches).
+    ''' times for one search: it always runs on the window's thread, a call queued by the tasks of
+    ''' an earlier search is dropped, and only the first call after a search that ran to its end
+    ''' stores that search in the index (GP.IndexSearches).
     ''' </summary>
     Friend Sub EnableGUI()
         If Me.InvokeRequired Then
-            Try
-                If Not Me.IsDisposed Then Me.BeginInvoke(New MethodInvoker(AddressOf EnableGUI))
-            Catch ex As InvalidOperationException
-            End Try
+            Dim searchNo As Integer = mSearchNo
+            OnUI(Sub() If searchNo = mSearchNo Then EnableGUI())
             Exit Sub
         End If
         If SEARCH AndAlso Not stopSrch AndAlso GP.IndexSearches Then StoreSearch()
@@ -70,10 +97,8 @@ Partial Public Class Form1
     ''' </summary>
     Friend Sub EnableGUI_OneThread()
         If Me.InvokeRequired Then
-            Try
-                If Not Me.IsDisposed Then Me.BeginInvoke(New MethodInvoker(AddressOf EnableGUI_OneThread))
-            Catch ex As InvalidOperationException
-            End Try
+            Dim searchNo As Integer = mSearchNo
+            OnUI(Sub() If searchNo = mSearchNo Then EnableGUI_OneThread())
             Exit Sub
         End If
         RestoreGUI()
@@ -126,16 +151,11 @@ Partial Public Class Form1
     End Sub
 
     ''' <summary>
-    ''' Adds a found file's row. The search tasks run on pool threads, so the row is added on the
-    ''' window's thread, in the order the tasks found the files; EnableGUI, queued the same way
-    ''' after the last task, runs after every row is in.
+    ''' Adds a found file's row on the window's thread, in the order the tasks found the files;
+    ''' EnableGUI, queued the same way after the last task, runs after every row is in.
     ''' </summary>
     Private Sub AddFoundItem(ByVal item As ListViewItem)
-        If lvFiles.InvokeRequired Then
-            lvFiles.BeginInvoke(New Action(Of ListViewItem)(AddressOf AddFoundItem), item)
-        Else
-            lvFiles.Items.Add(item)
-        End If
+        OnUI(Sub() lvFiles.Items.Add(item))
     End Sub
 #End Region
 

@@ -52,9 +52,12 @@ Partial Public Class Form1
         MaxThreads = GP.MaxThreads
         If GP.Language = CStr(Language.Bulgarian) Then currentCulture = BG
         TranslateUI(currentCulture)
+        Threading.Thread.CurrentThread.CurrentUICulture = currentCulture
+        Threading.Thread.CurrentThread.CurrentCulture = currentCulture
         mnuLang_BG.Checked = (currentCulture Is BG)
         mnuLang_Invariant.Checked = Not mnuLang_BG.Checked
         LoadFavorites()
+        LoadWebSettings()
         LoadOpenWithData()
         FillOpenWithMenu()
         cboCreated.SelectedIndex = cboCreated.Items.Count - 1

@@ -29,6 +29,7 @@ Partial Public Class Form1
         mJustFinished = False
         Me.OptimizedSrch = False
         TempPath = Me.lblSpath.Text
+        mSearchNo += 1
         NumOfFiles = 0
         ' FoundPattern is passed here as the numeric format string for the count.
         lblNum.Text = NumOfFiles.ToString(FoundPattern)
@@ -222,6 +223,7 @@ Partial Public Class Form1
         TempPath = Me.lblSpath.Text
         mJustFinished = False
         Me.OptimizedSrch = True
+        mSearchNo += 1
         FullFindWhat = ""
         mNewSearch = True
         SEARCH = True

@@ -34,8 +34,8 @@ Partial Public Class Form1
             ' Focus moves to the Stop button before the work starts, so a key press can stop the
             ' search. The DoEvents calls inside the loops are what let that click or key reach the
             ' form and set stopSrch.
-            btnStop.Focus()
-            btnStop.Select()
+            OnUI(AddressOf btnStop.Focus)
+            OnUI(AddressOf btnStop.Select)
             Application.DoEvents()
 
             If FullFindWhat <> "" Then FullFindWhat = String.Intern(FullFindWhat)
@@ -48,6 +48,8 @@ Partial Public Class Form1
                 ' branch goes on to the subfolders.
                 fileList = dir.GetFiles(Extention)
                 For Each File As FileInfo In fileList
+                    ' The "created" filter, as the per-folder overloads apply it.
+                    If Not ((FileDate > Date.Today) OrElse File.CreationTime > FileDate) Then Continue For
                     If HasBeenUsed(File.FullName) Then Continue For
 
                     Dim item As ListViewItem
@@ -55,7 +57,7 @@ Partial Public Class Form1
                         ' stopSrch is checked before each file. On a stop the progress bar is
                         ' cleared and the method returns before the ready message is set.
                         If Me.stopSrch = True Then
-                            pb.Value = 0
+                            OnUI(Sub() pb.Value = 0)
                             Exit Sub
                         End If
 
@@ -96,12 +98,12 @@ Partial Public Class Form1
                         item.SubItems.Add(ccp)
                         item.SubItems.Add(FormatSize(.Length))
                         item.SubItems.Add(.LastWriteTime.ToLongDateString)
-                        lvFiles.Items.Add(item)
+                        AddFoundItem(item)
                         Application.DoEvents()
 
                     End With
                     NumOfFiles += 1
-                    lblNum.Text = NumOfFiles.ToString(FoundPattern)
+                    OnUI(Sub() lblNum.Text = NumOfFiles.ToString(FoundPattern))
                     Application.DoEvents()
                 Next
 
@@ -113,12 +115,13 @@ Partial Public Class Form1
             Else
                 fileList = dir.GetFiles(Extention)
                 For Each File As FileInfo In fileList
+                    If Not ((FileDate > Date.Today) OrElse File.CreationTime > FileDate) Then Continue For
                     If HasBeenUsed(File.FullName) Then Continue For
 
                     Dim item As ListViewItem
                     With File
                         If Me.stopSrch = True Then
-                            pb.Value = 0
+                            OnUI(Sub() pb.Value = 0)
                             Exit Sub
                         End If
 
@@ -146,12 +149,12 @@ Partial Public Class Form1
                         item.SubItems.Add(ccp)
                         item.SubItems.Add(FormatSize(.Length))
                         item.SubItems.Add(.LastWriteTime.ToLongDateString)
-                        lvFiles.Items.Add(item)
+                        AddFoundItem(item)
                         Application.DoEvents()
 
                     End With
                     NumOfFiles += 1
-                    lblNum.Text = NumOfFiles.ToString(FoundPattern)
+                    OnUI(Sub() lblNum.Text = NumOfFiles.ToString(FoundPattern))
                     Application.DoEvents()
                 Next
 
@@ -163,7 +166,7 @@ Partial Public Class Form1
             ShowError(ex, GetResourceString("errUnexpected"))
         End Try
 
-        lblsize.Text = GetResourceString("msgReady")
+        OnUI(Sub() lblsize.Text = GetResourceString("msgReady"))
 
     End Sub
 
@@ -181,8 +184,8 @@ Partial Public Class Form1
             'Put in a temp variable the path
             TempPath = lblSpath.Text
 
-            btnStop.Focus()
-            btnStop.Select()
+            OnUI(AddressOf btnStop.Focus)
+            OnUI(AddressOf btnStop.Select)
             Application.DoEvents()
 
             If IncludeSubfold = True Then
@@ -191,12 +194,13 @@ Partial Public Class Form1
                 For Each item As String In mUserPatterns
                     fileList = dir.GetFiles(item)
                     For Each File As FileInfo In fileList
+                        If Not ((FileDate > Date.Today) OrElse File.CreationTime > FileDate) Then Continue For
                         If HasBeenUsed(File.FullName) Then Continue For
 
                         Dim item_ As ListViewItem
                         With File
                             If Me.stopSrch = True Then
-                                pb.Value = 0
+                                OnUI(Sub() pb.Value = 0)
                                 Exit Sub
                             End If
 
@@ -224,12 +228,12 @@ Partial Public Class Form1
                             item_.SubItems.Add(ccp)
                             item_.SubItems.Add(FormatSize(.Length))
                             item_.SubItems.Add(.LastWriteTime.ToLongDateString)
-                            lvFiles.Items.Add(item_)
+                            AddFoundItem(item_)
                             Application.DoEvents()
 
                         End With
                         NumOfFiles += 1
-                        lblNum.Text = NumOfFiles.ToString(FoundPattern)
+                        OnUI(Sub() lblNum.Text = NumOfFiles.ToString(FoundPattern))
                         Application.DoEvents()
                     Next
                 Next
@@ -242,12 +246,13 @@ Partial Public Class Form1
                 For Each item As String In mUserPatterns
                     fileList = dir.GetFiles(item)
                     For Each File As FileInfo In fileList
+                        If Not ((FileDate > Date.Today) OrElse File.CreationTime > FileDate) Then Continue For
                         If HasBeenUsed(File.FullName) Then Continue For
 
                         Dim item_ As ListViewItem
                         With File
                             If Me.stopSrch = True Then
-                                pb.Value = 0
+                                OnUI(Sub() pb.Value = 0)
                                 Exit Sub
                             End If
 
@@ -275,12 +280,12 @@ Partial Public Class Form1
                             item_.SubItems.Add(ccp)
                             item_.SubItems.Add(FormatSize(.Length))
                             item_.SubItems.Add(.LastWriteTime.ToLongDateString)
-                            lvFiles.Items.Add(item_)
+                            AddFoundItem(item_)
                             Application.DoEvents()
 
                         End With
                         NumOfFiles += 1
-                        lblNum.Text = NumOfFiles.ToString(FoundPattern)
+                        OnUI(Sub() lblNum.Text = NumOfFiles.ToString(FoundPattern))
                         Application.DoEvents()
                     Next
                 Next
@@ -292,7 +297,7 @@ Partial Public Class Form1
             ShowError(ex, GetResourceString("errUnexpected"))
         End Try
 
-        lblsize.Text = GetResourceString("msgReady")
+        OnUI(Sub() lblsize.Text = GetResourceString("msgReady"))
 
     End Sub
 
@@ -308,7 +313,7 @@ Partial Public Class Form1
             ' The path label is overwritten with the folder being scanned, which is why the caller
             ' copied the starting folder into TempPath first. After a recursive search the label
             ' holds the last folder visited.
-            lblSpath.Text = path
+            OnUI(Sub() lblSpath.Text = path)
 
             ' A folder whose children cannot be read, for example because access is denied, is
             ' skipped together with its whole subtree, without any message.
@@ -323,7 +328,7 @@ Partial Public Class Form1
             ' the remaining sibling folders at this level.
             For Each dir As DirectoryInfo In ChildDirs
                 If Me.stopSrch = True Then
-                    pb.Value = 0
+                    OnUI(Sub() pb.Value = 0)
                     Exit Sub
                 End If
 
@@ -352,7 +357,7 @@ Partial Public Class Form1
         Try
             If Me.stopSrch = True Then Exit Sub
             Dim dir As New DirectoryInfo(path)
-            lblSpath.Text = path
+            OnUI(Sub() lblSpath.Text = path)
 
             ChildDirs = dir.GetDirectories
 
@@ -363,7 +368,7 @@ Partial Public Class Form1
         Try
             For Each dir As DirectoryInfo In ChildDirs
                 If Me.stopSrch = True Then
-                    pb.Value = 0
+                    OnUI(Sub() pb.Value = 0)
                     Exit Sub
                 End If
 
@@ -382,7 +387,7 @@ Partial Public Class Form1
 
     Private Sub GetFiles(ByVal Dirpath As String)
         If Me.stopSrch = True Then
-            pb.Value = 0
+            OnUI(Sub() pb.Value = 0)
             Exit Sub
         End If
 
@@ -396,13 +401,13 @@ Partial Public Class Form1
                 ' FullFindWhat, which GetFiles(Pattern, IncludeSubfold) sets before recursing.
                 sFileList = Directory.GetFiles(Dirpath, FullFindWhat)
             Catch ex As Exception
-                lvFiles.EndUpdate()
+                OnUI(AddressOf lvFiles.EndUpdate)
                 Exit Sub
             End Try
 
             ' Redrawing is frozen only for folders with more matches than RefreshCount, so small
             ' folders update row by row.
-            If sFileList.Length > RefreshCount Then lvFiles.BeginUpdate()
+            If sFileList.Length > RefreshCount Then OnUI(AddressOf lvFiles.BeginUpdate)
 
             For Each fname As String In sFileList
                 Dim path As String = fname
@@ -458,11 +463,11 @@ Partial Public Class Form1
                             End SyncLock
 
                         End With
-                        lblNum.Text = NumOfFiles.ToString(FoundPattern)
+                        OnUI(Sub() lblNum.Text = NumOfFiles.ToString(FoundPattern))
                         Application.DoEvents()
 
                         If Me.stopSrch = True Then
-                            pb.Value = 0
+                            OnUI(Sub() pb.Value = 0)
                             Exit Sub
                         End If
                     End If
@@ -470,24 +475,24 @@ Partial Public Class Form1
                     ' While redrawing is frozen, the view is released each time the running total
                     ' reaches a multiple of 20, so progress stays visible. The count is the total
                     ' for the whole search, not for this folder.
-                    If sFileList.Length > RefreshCount AndAlso NumOfFiles Mod ThreadNum_20 = 0 Then lvFiles.EndUpdate()
+                    If sFileList.Length > RefreshCount AndAlso NumOfFiles Mod ThreadNum_20 = 0 Then OnUI(AddressOf lvFiles.EndUpdate)
                 End If
 
             Next
 
-            If sFileList.Length > RefreshCount Then lvFiles.EndUpdate()
+            If sFileList.Length > RefreshCount Then OnUI(AddressOf lvFiles.EndUpdate)
 
             Application.DoEvents()
 
 
         Catch ex As Exception
-            lvFiles.EndUpdate()
+            OnUI(AddressOf lvFiles.EndUpdate)
         End Try
     End Sub
 
     Private Sub GetFiles(ByVal Dirpath As String, ByVal FilePattern As String)
         If Me.stopSrch = True Then
-            pb.Value = 0
+            OnUI(Sub() pb.Value = 0)
             Exit Sub
         End If
 
@@ -498,11 +503,11 @@ Partial Public Class Form1
             Try
                 sFileList = Directory.GetFiles(Dirpath, FilePattern)
             Catch ex As Exception
-                lvFiles.EndUpdate()
+                OnUI(AddressOf lvFiles.EndUpdate)
                 Exit Sub
             End Try
 
-            If sFileList.Length > RefreshCount Then lvFiles.BeginUpdate()
+            If sFileList.Length > RefreshCount Then OnUI(AddressOf lvFiles.BeginUpdate)
 
             For Each fname As String In sFileList
                 Dim path As String = fname
@@ -549,34 +554,34 @@ Partial Public Class Form1
                             End SyncLock
 
                         End With
-                        lblNum.Text = NumOfFiles.ToString(FoundPattern)
+                        OnUI(Sub() lblNum.Text = NumOfFiles.ToString(FoundPattern))
                         Application.DoEvents()
 
                         If Me.stopSrch = True Then
-                            pb.Value = 0
+                            OnUI(Sub() pb.Value = 0)
                             Exit Sub
                         End If
                     End If
 
-                    If sFileList.Length > RefreshCount AndAlso NumOfFiles Mod ThreadNum_20 = 0 Then lvFiles.EndUpdate()
+                    If sFileList.Length > RefreshCount AndAlso NumOfFiles Mod ThreadNum_20 = 0 Then OnUI(AddressOf lvFiles.EndUpdate)
                 End If
 
             Next
 
-            If sFileList.Length > RefreshCount Then lvFiles.EndUpdate()
+            If sFileList.Length > RefreshCount Then OnUI(AddressOf lvFiles.EndUpdate)
 
             Application.DoEvents()
 
 
         Catch ex As Exception
-            lvFiles.EndUpdate()
+            OnUI(AddressOf lvFiles.EndUpdate)
         End Try
     End Sub
 
     Private Sub GetFiles_MultiPattern(ByVal Dirpath As String)
 
         If stopSrch = True Then
-            pb.Value = 0
+            OnUI(Sub() pb.Value = 0)
             Exit Sub
         End If
 
@@ -589,7 +594,7 @@ Partial Public Class Form1
             Next
 
         Catch ex As Exception
-            lvFiles.EndUpdate()
+            OnUI(AddressOf lvFiles.EndUpdate)
         End Try
 
 

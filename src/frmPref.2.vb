@@ -230,10 +230,8 @@ Partial Public Class frmPref
             End If
             Prev.Items(I).ForeColor = lblText.BackColor
         Next
-        If Prev.Items.Count > 3 Then
-            Prev.Items(1).ForeColor = lblHidden.BackColor
-            Prev.Items(3).ForeColor = lblSysF.BackColor
-        End If
+        Prev.Items(1).ForeColor = lblHidden.BackColor
+        Prev.Items(3).ForeColor = lblSysF.BackColor
         PreviewFont()
         ' Each swatch writes its name in black or white, whichever reads on its colour.
         For Each lbl As Label In New Label() {lblBG, lblText, lblHidden, lblSysF, lblBG2}

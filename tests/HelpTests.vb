@@ -102,10 +102,11 @@ Public Class HelpTests
         Try
             For Each lang In {"iv", "bg"}
                 If lang = "bg" Then f.mnuLang_BG.PerformClick() Else f.mnuLang_Invariant.PerformClick()
+                Dim before = Application.OpenForms.OfType(Of Find_File.ErrorReprt)().ToList()
                 f.mnuBGHELP.PerformClick()
                 Dim report As Find_File.ErrorReprt = Nothing
                 Assert.True(WaitFor(Function()
-                                        report = Application.OpenForms.OfType(Of Find_File.ErrorReprt)().FirstOrDefault()
+                                        report = Application.OpenForms.OfType(Of Find_File.ErrorReprt)().Except(before).FirstOrDefault()
                                         Return report IsNot Nothing
                                     End Function))
                 Assert.Equal(Misc("errUnexpected", lang), report.Text)
@@ -122,6 +123,7 @@ Public Class HelpTests
     Public Sub FeedbackLicenceAndWebSiteBuildTheirTargetsAndFailQuietly()
         Assert.Equal("mailto:feedback@mail.example?subject=Feedback&body=Hello,", Find_File.Form1.SendFeedback("feedback@mail.example", "Feedback", "Hello,"))
         Dim f = NewMainForm()
+        Dim before = Application.OpenForms.OfType(Of Find_File.ErrorReprt)().ToList()
         Try
             Dim seen = WithModal(Sub()
                                      f.mnuFeedBack.PerformClick()
@@ -129,7 +131,7 @@ Public Class HelpTests
                                      f.mnuWeb.PerformClick()
                                  End Sub, Sub(m) m.Close())
             Assert.Empty(seen)
-            Assert.Empty(Application.OpenForms.OfType(Of Find_File.ErrorReprt)())
+            Assert.Empty(Application.OpenForms.OfType(Of Find_File.ErrorReprt)().Except(before))
         Finally
             f.Close()
             f.Dispose()

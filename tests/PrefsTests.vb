@@ -46,6 +46,8 @@ Public Class PrefsTests
         Dim msgs = Answer(Function(d)
                               If TypeOf d IsNot Find_File.frmPref Then Return False
                               setup(CType(d, Find_File.frmPref))
+                              ' A window that OK or Cancel failed to close must not hold the test.
+                              If d.Visible Then d.Close() : Throw New Xunit.Sdk.XunitException("Preferences stayed open")
                               Return True
                           End Function, Sub() f.mnuPreferences.PerformClick())
         Assert.Empty(msgs)

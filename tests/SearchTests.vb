@@ -110,9 +110,7 @@ Public Class SearchTests
                 For Each order As String In {"Normal", "Reversed", "Mixed A", "Mixed B"}
                     f.GP.Algoritm = order
                     f.GP.IndexSearches = False
-                    Dim sw = Stopwatch.StartNew()
                     Search(f, t, "o", True)
-                    File.AppendAllText("/tmp/search/trace.txt", String.Format("{0} {1} {2} {3} {4}/{5}{6}", tier(0), order, Field(f, "temThredNum"), sw.ElapsedMilliseconds, Listed(f).Length, want.Length, vbLf & String.Join(vbLf, want.Except(Listed(f))) & vbLf))
                     Assert.Equal(tier(1), CInt(Field(f, "temThredNum")))
                     Assert.Equal(want, Listed(f))
                 Next
@@ -125,6 +123,183 @@ Public Class SearchTests
                 Assert.Equal(25, CInt(Field(f, "temThredNum")))
                 Assert.Equal(Expected(Path.Combine(t, "a0"), "o"), Listed(f))
             Next
+        Finally
+            Close(f)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub StopRestoresTheWindowAndASecondSearchWorks()
+        Dim t As String = MakeTree()
+        Dim f = NewMainForm()
+        Try
+            ' Stop comes when the first file is listed: Stop in one mode, Esc (the CancelButton) in
+            ' the other.
+            Dim stopped As Boolean
+            AddHandler f.lblNum.TextChanged, Sub()
+                                                 If stopped OrElse Not CBool(Field(f, "SEARCH")) Then Exit Sub
+                                                 stopped = True
+                                                 If f.ckbOptimize.Checked Then
+                                                     GetType(Form).GetMethod("ProcessDialogKey", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f, New Object() {Keys.Escape})
+                                                 Else
+                                                     f.btnStop.PerformClick()
+                                                 End If
+                                                 Assert.True(f.btnFind.Visible AndAlso Not f.btnStop.Visible AndAlso f.cboFindStr.Enabled AndAlso f.mnuReset.Enabled)
+                                             End Sub
+            For Each optimized As Boolean In {False, True}
+                stopped = False
+                Search(f, t, "o", optimized)
+                Assert.True(stopped)
+                WaitFor(Function() False, 1)
+                Assert.False(CBool(Field(f, "SEARCH")))
+                Assert.Equal(t, f.lblSpath.Text)
+                stopped = True
+                Search(f, t, "o", optimized)
+                Assert.Equal(Expected(t, "o"), Listed(f))
+            Next
+        Finally
+            Close(f)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub PatternsWithColonsExtensionsAndTheCreatedFilter()
+        Dim t As String = MakeTree()
+        Dim f = NewMainForm()
+        Try
+            Dim ext = Function(x As String) Directory.GetFiles(t, "*", SearchOption.AllDirectories).Where(Function(p) Path.GetFileName(p).Contains(x)).ToArray()
+            Search(f, t, "photo:.md", False)
+            Assert.Equal(Expected(t, "photo", ".md"), Listed(f))
+            ' A plain search after a ':' search uses its own pattern, not the old ones.
+            Search(f, t, "report.txt", False)
+            Assert.Equal(Expected(t, "report").Where(Function(p) p.EndsWith(".txt")).ToArray(), Listed(f))
+            Search(f, t, "notes : Report", True)
+            Assert.Equal(Expected(t, "notes", "Report"), Listed(f))
+            ' "This year": the report*.txt files are two years old (Mono gives the write time as
+            ' the creation time), including the one in the search folder itself.
+            f.cboCreated.SelectedIndex = 3
+            For Each optimized As Boolean In {False, True}
+                Search(f, t, "", optimized)
+                Assert.Equal(Directory.GetFiles(t, "*", SearchOption.AllDirectories).Where(Function(p) Not p.EndsWith(".txt")).OrderBy(Function(p) p).ToArray(), Listed(f))
+            Next
+        Finally
+            Close(f)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub FinishedSearchIsStoredInTheIndexAndReadAgainAfterARestart()
+        Dim t As String = MakeTree()
+        Dim appData As String = NewFolder("appdata")
+        Dim f = NewMainForm(appData)
+        Try
+            Search(f, t, "photo", True)
+            Assert.True(File.Exists(Path.Combine(appData, "Find File", "index.dat")))
+            ' The same search again lists the stored files first and then no row twice.
+            Search(f, t, "photo", True)
+            Assert.Equal(Expected(t, "photo"), Listed(f))
+            ' After a restart the index is read from its file.
+            Close(f)
+            f = NewMainForm(appData)
+            Assert.Null(Field(f, "IXS"))
+            GetType(Find_File.Form1).GetMethod("LoadIndex", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f, Nothing)
+            Dim stored() As String = Field(f, "IXS").Find("*photo*.*||" & t)
+            Assert.Equal(Expected(t, "photo"), stored.OrderBy(Function(p) p).ToArray())
+            Search(f, t, "photo", True)
+            Assert.Equal(Expected(t, "photo"), Listed(f))
+        Finally
+            Close(f)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub MissingFolderGivesWhatTheCodeSays()
+        Dim f = NewMainForm()
+        Try
+            Dim missing As String = Path.Combine(NewFolder("gone"), "nothere")
+            Dim before As Integer = Application.OpenForms.Count
+            Search(f, missing, "x", False)
+            ' The one-thread search reports the error in an error window.
+            Assert.True(WaitFor(Function() Application.OpenForms.OfType(Of Find_File.ErrorReprt)().Any(), 5))
+            For Each r In Application.OpenForms.OfType(Of Find_File.ErrorReprt)().ToList() : r.Close() : Next
+            ' The optimized search finds nothing and restores the window.
+            Search(f, missing, "x", True)
+            Assert.Empty(Listed(f))
+            Assert.Equal(missing, f.lblSpath.Text)
+        Finally
+            Close(f)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub PathMenusMoveUpCopyAndTakeTheClipboard()
+        Dim t As String = MakeTree()
+        Dim f = NewMainForm()
+        Try
+            f.lblSpath.Text = Path.Combine(t, "a1", "b0")
+            f.mnuOneLev.PerformClick()
+            Assert.Equal(Path.Combine(t, "a1"), f.lblSpath.Text)
+            f.mnuPath_UPOLV.PerformClick()
+            Assert.Equal(t, f.lblSpath.Text)
+            Assert.True(f.mnuOneLev.Enabled AndAlso f.mnuPath_UPOLV.Enabled)
+            f.mnuCopyPath.PerformClick()
+            Assert.Equal(t, Clipboard.GetText())
+            ' A file on the clipboard gives its folder; other text leaves the path as it was.
+            Clipboard.SetText(Directory.GetFiles(Path.Combine(t, "a2")).First())
+            f.mnuPath_ToClipBoard.PerformClick()
+            Assert.Equal(Path.Combine(t, "a2"), f.lblSpath.Text)
+            Clipboard.SetText("no such folder")
+            f.mnuCD_ClipB.PerformClick()
+            Assert.Equal(Path.Combine(t, "a2"), f.lblSpath.Text)
+            Assert.Equal(f.GetResourceString("msgClipNoPath"), f.lblsize.Text)
+            ' A drive root (which does not exist here): no level up.
+            f.mnuPath_ToC.PerformClick()
+            Assert.Equal("C:\", f.lblSpath.Text)
+            Assert.False(f.mnuOneLev.Enabled OrElse f.mnuPath_UPOLV.Enabled)
+        Finally
+            Close(f)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub HistoryKeepsSearchTermsNewestFirstAndAutoMemTrimsIt()
+        Dim t As String = MakeTree()
+        Dim f = NewMainForm()
+        Try
+            Search(f, t, "photo", False)
+            Search(f, t, "notes", False)
+            Search(f, t, "photo", False)
+            Assert.Equal({"notes", "photo"}, f.cboFindStr.Items.Cast(Of String)().ToArray())
+            ' Past 3000 entries a search keeps the newest 500 and adds its own.
+            f.cboFindStr.Items.AddRange(Enumerable.Range(1, 3000).Select(Function(i) CObj("old" & i)).ToArray())
+            Search(f, t, "report", False)
+            Assert.Equal(501, f.cboFindStr.Items.Count)
+            Assert.Equal({"report", "notes", "photo"}, f.cboFindStr.Items.Cast(Of String)().Take(3).ToArray())
+            f.cboFindStr.Items.AddRange(Enumerable.Range(1, 100).Select(Function(i) CObj("more" & i)).ToArray())
+            f.mnuAM_RemOld.PerformClick()
+            Assert.Equal(500, f.cboFindStr.Items.Count)
+            Assert.Equal("report", f.cboFindStr.Items(0))
+            f.mnuAM_RemAll.PerformClick()
+            Assert.Equal(0, f.cboFindStr.Items.Count)
+        Finally
+            Close(f)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub ResetEmptiesTheListAndTheNextSearchWorks()
+        Dim t As String = MakeTree()
+        Dim f = NewMainForm()
+        Try
+            Search(f, t, "o", True)
+            Assert.NotEmpty(Listed(f))
+            f.mnuReset.PerformClick()
+            Assert.Empty(Listed(f))
+            Assert.Equal("", f.lblNum.Text)
+            Assert.Equal("", f.cboFindStr.Text)
+            Assert.True(f.btnFind.Visible AndAlso f.cboFindStr.Enabled AndAlso f.mnuPath.Enabled)
+            Search(f, t, "notes", True)
+            Assert.Equal(Expected(t, "notes"), Listed(f))
         Finally
             Close(f)
         End Try

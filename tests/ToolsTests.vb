@@ -7,12 +7,14 @@ Imports System.Reflection
 ''' </summary>
 Public Class ToolsTests
 
-    ''' <summary>Adds a row per new file as a search adds it (name, folder ending in a separator) and selects exactly those rows.</summary>
+    ''' <summary>Adds a row per new file as a search adds it (name, folder ending in a separator, size, date) and selects exactly those rows.</summary>
     Private Shared Sub SelectFiles(ByVal f As Find_File.Form1, ByVal ParamArray files() As String)
         Dim listed = f.lvFiles.Items.Cast(Of ListViewItem)().Select(Function(i) i.SubItems(1).Text & i.Text).ToList()
         For Each file As String In files.Except(listed)
             Dim it As New ListViewItem(Path.GetFileName(file))
             it.SubItems.Add(Path.GetDirectoryName(file) & Path.DirectorySeparatorChar)
+            it.SubItems.Add(Find_File.Form1.FormatSize(New FileInfo(file).Length))
+            it.SubItems.Add(IO.File.GetLastWriteTime(file).ToString("dd/MMMM/yyyy"))
             f.lvFiles.Items.Add(it)
         Next
         For Each it As ListViewItem In f.lvFiles.Items
@@ -37,12 +39,17 @@ Public Class ToolsTests
         Return data
     End Function
 
-    ''' <summary>Closes every window but the main one, then the main one.</summary>
+    ''' <summary>Closes every window but the main one (so the tools tell Form1 they are done), then the main one.</summary>
     Private Shared Sub CloseAll(ByVal f As Form)
-        For Each o As Form In Application.OpenForms.Cast(Of Form)().ToList()
-            If o IsNot f Then o.Dispose()
-        Next
-        f.Close()
+        AnswerDialogs(Sub()
+                          For Each o As Form In Application.OpenForms.Cast(Of Form)().ToList()
+                              If o IsNot f Then
+                                  o.Close()
+                                  o.Dispose()
+                              End If
+                          Next
+                          f.Close()
+                      End Sub, DialogResult.Yes)
         f.Dispose()
     End Sub
 
@@ -293,6 +300,7 @@ Public Class ToolsTests
                             dlg.btnSearch.PerformClick()
                             Return String.Join(" ", dlg.lvResults.Items.Cast(Of ListViewItem)().Select(Function(i) i.Text))
                         End Function
+            dlg.chbIC.Checked = False
             dlg.chbWholeWord.Checked = True
             Assert.Equal("00001 00004", lines("cat"))
             Assert.Equal("2 matching lines found.", dlg.lblStatus.Text)
