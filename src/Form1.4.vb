@@ -129,6 +129,12 @@ Partial Public Class Form1
         mnuEdit_ClearHold.Enabled = mnuEdit_Fetch.Enabled
         mnuSaveResults.Enabled = lvFiles.Items.Count > 0
         mnuEdit_Hold.Enabled = mnuSaveResults.Enabled
+        ' As at the end of Fetch: with rows listed and none selected, the selection commands open.
+        mnuEdit_SelByName.Enabled = mnuSaveResults.Enabled
+        mnuEdit_SelBySize.Enabled = mnuSaveResults.Enabled
+        mnuEdit_SelByAtrr.Enabled = mnuSaveResults.Enabled
+        mnuEdit_SelAll.Enabled = mnuSaveResults.Enabled
+        mnuEdit_SelInvert.Enabled = mnuSaveResults.Enabled
         lvFiles.EndUpdate()
         pb.Value = 0
         lblNum.Text = lvFiles.Items.Count.ToString(FoundPattern)
@@ -215,7 +221,7 @@ Partial Public Class Form1
                 Wh3.Set()
                 Wh2.Set()
                 Wh1.Set()
-            ' Blocks: 6, 7, 8, 9, 10, 1, 2, 3, 4, 5.
+            ' In blocks: 6 to 10, 1 to 5.
             Case TM.v_Mixed_A
                 Wh6.Set()
                 Wh7.Set()
@@ -322,7 +328,7 @@ Partial Public Class Form1
                 Wh3.Set()
                 Wh2.Set()
                 Wh1.Set()
-            ' Blocks: 11, 12, 13, 14, 15, 1, 2, 3, 4, 5, 6, 7, 8, 9, 10.
+            ' In blocks: 11 to 15, 1 to 10.
             Case TM.v_Mixed_A
                 Wh11.Set()
                 Wh12.Set()
@@ -464,7 +470,7 @@ Partial Public Class Form1
                 Wh3.Set()
                 Wh2.Set()
                 Wh1.Set()
-            ' Blocks: 11, 12, 13, 14, 15, 1, 2, 3, 4, 5, 16, 17, 18, 19, 20, 6, 7, 8, 9, 10.
+            ' In blocks: 11 to 15, 1 to 5, 16 to 20, 6 to 10.
             Case TM.v_Mixed_A
                 Wh11.Set()
                 Wh12.Set()
@@ -642,8 +648,7 @@ Partial Public Class Form1
                 Wh3.Set()
                 Wh2.Set()
                 Wh1.Set()
-            ' Blocks: 21, 22, 23, 24, 25, 1, 2, 3, 4, 5, 6, 7, 8, 9, 10, 16, 17, 18, 19, 20, 11, 12,
-            ' 13, 14, 15.
+            ' In blocks: 21 to 25, 1 to 10, 16 to 20, 11 to 15.
             Case TM.v_Mixed_A
                 Wh21.Set()
                 Wh22.Set()
