@@ -489,7 +489,7 @@ Partial Public Class Form1
             Exit Sub
         End If
         Try
-            Process.Start(filename)
+            ShellOpen(filename)
             lblsize.Text = GetResourceString("msgOpened") & " " & Path.GetFileName(filename)
         Catch ex As Exception
             ' Only an error whose message starts with this text opens the program picker. Every
@@ -503,6 +503,20 @@ Partial Public Class Form1
         End Try
     End Sub
 
+
+    ''' <summary>
+    ''' Opens a document, a page or a mail address the way the shell does: on Unix through
+    ''' xdg-open, which Process.Start does not reach there.
+    ''' </summary>
+    Public Shared Sub ShellOpen(ByVal target As String)
+        If Environment.OSVersion.Platform = PlatformID.Unix Then
+            Dim psi As New ProcessStartInfo("xdg-open", """" & target & """")
+            psi.UseShellExecute = False
+            Process.Start(psi)
+        Else
+            Process.Start(target)
+        End If
+    End Sub
 
     Public Sub OpenWithFile(ByVal ProgramPath As String, ByVal filename As String)
         If filename = "" Then

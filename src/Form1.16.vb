@@ -412,9 +412,9 @@ Restart:
             ' CDbl throws on a non-numeric Language value, and the error is shown. A value of 1
             ' opens the manual in the bg subfolder.
             If CDbl(Me.GP.Language) = 1 Then
-                System.Diagnostics.Process.Start(Application.StartupPath + "\bg\FindFileUM_BG.html")
+                ShellOpen(Path.Combine(Application.StartupPath, "bg", "FindFileUM_BG.html"))
             Else
-                System.Diagnostics.Process.Start(Application.StartupPath + "\FindFileUM_EN.html")
+                ShellOpen(Path.Combine(Application.StartupPath, "FindFileUM_EN.html"))
             End If
         Catch ex As Exception
             ShowError(ex, GetResourceString("errUnexpected"))
@@ -425,7 +425,7 @@ Restart:
             Dim MySubject As String = GetResourceString("fbSubject")
             Dim MyBody As String = GetResourceString("fbBody")
             Dim MyTo As String = "feedback@mail.example"
-            System.Diagnostics.Process.Start(SendFeedback(MyTo, MySubject, MyBody))
+            ShellOpen(SendFeedback(MyTo, MySubject, MyBody))
         Catch ex As Exception
 
         End Try
@@ -440,16 +440,16 @@ Restart:
     Private Sub mnuLicense_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuLicense.Click
         Try
             If CDbl(Me.GP.Language) = 1 Then
-                System.Diagnostics.Process.Start("http://creativecommons.org/licenses/by-sa/2.5/bg/deed.bg")
+                ShellOpen("http://creativecommons.org/licenses/by-sa/2.5/bg/deed.bg")
             Else
-                System.Diagnostics.Process.Start("http://creativecommons.org/licenses/by-sa/2.5/bg/deed.en")
+                ShellOpen("http://creativecommons.org/licenses/by-sa/2.5/bg/deed.en")
             End If
         Catch ex As Exception
         End Try
     End Sub
     Private Sub mnuWeb_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuWeb.Click
         Try
-            System.Diagnostics.Process.Start(Me.WebSite)
+            ShellOpen(Me.WebSite)
         Catch ex As Exception
         End Try
     End Sub

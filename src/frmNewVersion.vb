@@ -41,7 +41,7 @@ Partial Public Class frmNewVersion
 			' The designer makes this form TopMost; clear it so the browser opened next can come
 			' to the front.
 			Me.TopMost = False
-			System.Diagnostics.Process.Start(address)
+			Form1.ShellOpen(address)
 		Catch ex As Exception
 			'we dont care about errors here, nothing will happen in this program...
 		End Try

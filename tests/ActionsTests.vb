@@ -101,20 +101,23 @@ Public Class ActionsTests
     End Function
 
     <Fact>
-    Public Sub OpenStartsTheFileOrReportsWhyItCannot()
+    Public Sub OpenHandsEachFileToTheDesktopOpenerOrReportsWhyItCannot()
         Dim dir = NewFolder("open")
-        Dim runnable = Stub(dir, "run me")
-        Dim doc = MakeFiles(dir, "a doc.txt")(0)
+        Dim docs = MakeFiles(dir, "a doc.txt", "b.txt")
+        Dim oldPath As String = Environment.GetEnvironmentVariable("PATH")
+        Dim log = UseStubs()
         Dim f = NewMainForm()
         Try
-            List(f, {runnable, doc}, 0)
+            List(f, docs, 0)
             f.mnuFile_View.PerformClick()
-            Assert.Equal(1, Ran(runnable).Length)
-            Assert.Equal(f.GetResourceString("msgOpened") & " run me", f.lblsize.Text)
-
-            ' A document: Process.Start fails under Mono with a message other than "No application
-            ' is associated", so the error is reported instead of the program picker.
+            Assert.Equal("xdg-open " & docs(0), StubLine(log))
+            Assert.Equal(f.GetResourceString("msgOpened") & " a doc.txt", f.lblsize.Text)
             SelectRows(f, 1)
+            f.cmnuViewFile.PerformClick()
+            Assert.Equal("xdg-open " & docs(1), StubLine(log))
+
+            ' No opener to start: the error is reported, not the program picker.
+            Environment.SetEnvironmentVariable("PATH", NewFolder("empty"))
             f.cmnuViewFile.PerformClick()
             Dim r = Report()
             Assert.NotNull(r)
@@ -124,6 +127,7 @@ Public Class ActionsTests
             SelectRows(f)
             Assert.Equal({f.GetResourceString("msgNoSelFileTitle")}, Answer(AddressOf OkOnly, Sub() f.mnuFile_View.PerformClick()))
         Finally
+            Environment.SetEnvironmentVariable("PATH", oldPath)
             CloseAll()
         End Try
     End Sub
@@ -320,24 +324,21 @@ Public Class ActionsTests
     Public Sub FolderConsoleAndPathGoToTheirProgramsOrReportTheirAbsence()
         Dim dir = NewFolder("folder")
         Dim other = NewFolder("other")
-        Dim bin = NewFolder("bin")
-        Dim explorer = Stub(bin, "explorer.exe")
-        Dim cmd = Stub(bin, "cmd.exe")
         Dim files = MakeFiles(dir, "a b.txt", "c.txt").Concat(MakeFiles(other, "d.txt")).ToArray()
         Dim oldPath As String = Environment.GetEnvironmentVariable("PATH")
-        Environment.SetEnvironmentVariable("PATH", bin & Path.PathSeparator & oldPath)
+        Dim log = UseStubs()
         Dim f = NewMainForm()
         Try
             List(f, files, 0)
             f.mnuFile_OpenFolder.PerformClick()
-            Assert.Equal("/select," & files(0), Ran(explorer)(1))
+            Assert.Equal("explorer.exe /select," & files(0), StubLine(log))
             f.cmnuCFP.PerformClick()
             Assert.Equal(files(0), Clipboard.GetText())
             f.cmnuStartConsole.PerformClick()
-            Assert.Equal(dir, Ran(cmd)(0))
+            Assert.Equal("cmd.exe in " & dir, StubLine(log))
             f.lblSpath.Text = other
             f.mnuStartConsole.PerformClick()
-            Assert.Equal(other, Ran(cmd)(0))
+            Assert.Equal("cmd.exe in " & other, StubLine(log))
 
             Dim popup = GetType(Menu).Assembly.GetType("System.Windows.Forms.ContextMenu").GetMethod("OnPopup", BindingFlags.NonPublic Or BindingFlags.Instance)
             SelectRows(f, 0, 2)
@@ -347,7 +348,7 @@ Public Class ActionsTests
             popup.Invoke(f.cmMSelect, {EventArgs.Empty})
             Assert.True(f.cmnuContainingM.Enabled)
             f.cmnuContainingM.PerformClick()
-            Assert.Equal("/select," & files(0), Ran(explorer)(1))
+            Assert.Equal("explorer.exe /select," & files(0), StubLine(log))
 
             Environment.SetEnvironmentVariable("PATH", oldPath)
             SelectRows(f, 2)

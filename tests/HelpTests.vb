@@ -5,8 +5,8 @@ Imports System.Resources
 
 ''' <summary>
 ''' The Help menu through Form1 as Main builds it: About, the user manual, the quick tour, feedback,
-''' licence and web site, and the update check against a local stand-in of the web site
-''' (python3 -m http.server over a folder holding version.txt, as stubs/serve-update-site.sh runs it).
+''' licence and web site reaching stubs/xdg-open, and the update check against
+''' stubs/serve-update-site.sh.
 ''' </summary>
 Public Class HelpTests
     ''' <summary>Application.ProductVersion as the program's own code sees it.</summary>
@@ -66,73 +66,78 @@ Public Class HelpTests
     End Sub
 
     <Fact>
-    Public Sub UpdateCheckShowsTheNewerVersionTheSiteServes()
-        Dim newer As String = ProgramVersion & ".1"
-        Dim seen = CheckForUpdatesAgainst(newer)
-        Dim nv = Assert.IsType(Of Find_File.frmNewVersion)(seen.Single())
-        Assert.Equal(newer, nv.lblNew.Text)
-        Assert.Equal(ProgramVersion, nv.lblCurrent.Text)
-        Dim address = GetType(Find_File.frmNewVersion).GetField("address", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(nv)
-        Assert.Matches("^http://127\.0\.0\.1:\d+/Downl\.html$", CStr(address))
+    Public Sub UpdateCheckShowsTheNewerVersionTheSiteServesAndVisitsItsPage()
+        Dim newer As String = File.ReadAllLines(Path.Combine(Stubs, "update-site", "version.txt"))(0)
+        Dim oldPath As String = Environment.GetEnvironmentVariable("PATH")
+        Dim log = UseStubs()
+        Dim texts As String() = Nothing
+        Try
+            Dim seen = CheckForUpdatesAgainst(Nothing, Sub(m)
+                                                           Dim nv = CType(m, Find_File.frmNewVersion)
+                                                           texts = {nv.lblNew.Text, nv.lblCurrent.Text}
+                                                           nv.btnVisitSite.PerformClick()
+                                                       End Sub)
+            Assert.IsType(Of Find_File.frmNewVersion)(seen.Single())
+            Assert.Equal({newer, ProgramVersion}, texts)
+            Assert.Matches("^xdg-open http://127\.0\.0\.1:\d+/Downl\.html$", StubLine(log))
+        Finally
+            Environment.SetEnvironmentVariable("PATH", oldPath)
+        End Try
     End Sub
 
     <Fact>
     Public Sub UpdateCheckSaysNoUpdateForTheSameVersion()
-        Dim seen = CheckForUpdatesAgainst(ProgramVersion)
+        Dim root As String = NewFolder("site")
+        File.WriteAllText(Path.Combine(root, "version.txt"), ProgramVersion & vbLf)
+        Dim seen = CheckForUpdatesAgainst(root)
         Assert.Equal(Misc("msgUpdaterTitle"), seen.Single().Text)
     End Sub
 
     <Fact>
     Public Sub UpdateCheckSaysNoUpdateWhenNoSiteAnswers()
-        Dim seen = CheckForUpdatesAgainst(Nothing)
+        Dim seen = CheckForUpdatesAgainst("")
         Assert.Equal(Misc("msgUpdaterTitle"), seen.Single().Text)
     End Sub
 
     ''' <summary>
-    ''' The manuals are copied beside the program (here the test's copy of it). The handler reaches
-    ''' Process.Start for each language; under this Mono that fails for a page, and the error
-    ''' report opens in the language chosen.
+    ''' The manuals are copied beside the program (here the test's copy of it), and each language's
+    ''' path beside the starting program (here the test host) reaches the opener.
     ''' </summary>
     <Fact>
-    Public Sub UserManualIsShippedAndItsHandlerReportsTheFailedStartInEachLanguage()
-        Dim dir As String = AppDomain.CurrentDomain.BaseDirectory
-        Assert.True(File.Exists(Path.Combine(dir, "FindFileUM_EN.html")))
-        Assert.True(File.Exists(Path.Combine(dir, "bg", "FindFileUM_BG.html")))
+    Public Sub UserManualReachesTheOpenerInEachLanguage()
+        Dim oldPath As String = Environment.GetEnvironmentVariable("PATH")
+        Dim log = UseStubs()
         Dim f = NewMainForm()
         Try
-            For Each lang In {"iv", "bg"}
-                If lang = "bg" Then f.mnuLang_BG.PerformClick() Else f.mnuLang_Invariant.PerformClick()
-                Dim before = Application.OpenForms.OfType(Of Find_File.ErrorReprt)().ToList()
+            For Each page In {"FindFileUM_EN.html", Path.Combine("bg", "FindFileUM_BG.html")}
+                If page.StartsWith("bg") Then f.mnuLang_BG.PerformClick() Else f.mnuLang_Invariant.PerformClick()
                 f.mnuBGHELP.PerformClick()
-                Dim report As Find_File.ErrorReprt = Nothing
-                Assert.True(WaitFor(Function()
-                                        report = Application.OpenForms.OfType(Of Find_File.ErrorReprt)().Except(before).FirstOrDefault()
-                                        Return report IsNot Nothing
-                                    End Function))
-                Assert.Equal(Misc("errUnexpected", lang), report.Text)
-                report.btnClose.PerformClick()
-                Assert.True(WaitFor(Function() report.IsDisposed))
+                Assert.Equal("xdg-open " & Path.Combine(Application.StartupPath, page), StubLine(log))
+                Assert.True(File.Exists(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, page)))
             Next
         Finally
+            Environment.SetEnvironmentVariable("PATH", oldPath)
             f.Close()
             f.Dispose()
         End Try
     End Sub
 
     <Fact>
-    Public Sub FeedbackLicenceAndWebSiteBuildTheirTargetsAndFailQuietly()
-        Assert.Equal("mailto:feedback@mail.example?subject=Feedback&body=Hello,", Find_File.Form1.SendFeedback("feedback@mail.example", "Feedback", "Hello,"))
+    Public Sub FeedbackLicenceAndWebSiteReachTheOpener()
+        Dim oldPath As String = Environment.GetEnvironmentVariable("PATH")
+        Dim log = UseStubs()
+        Environment.SetEnvironmentVariable("FINDFILE_WEBSITE", "http://127.0.0.1:1/")
         Dim f = NewMainForm()
-        Dim before = Application.OpenForms.OfType(Of Find_File.ErrorReprt)().ToList()
+        Environment.SetEnvironmentVariable("FINDFILE_WEBSITE", Nothing)
         Try
-            Dim seen = WithModal(Sub()
-                                     f.mnuFeedBack.PerformClick()
-                                     f.mnuLicense.PerformClick()
-                                     f.mnuWeb.PerformClick()
-                                 End Sub, Sub(m) m.Close())
-            Assert.Empty(seen)
-            Assert.Empty(Application.OpenForms.OfType(Of Find_File.ErrorReprt)().Except(before))
+            f.mnuFeedBack.PerformClick()
+            Assert.Equal("xdg-open " & Find_File.Form1.SendFeedback("feedback@mail.example", Misc("fbSubject"), Misc("fbBody")), StubLine(log))
+            f.mnuLicense.PerformClick()
+            Assert.Equal("xdg-open http://creativecommons.org/licenses/by-sa/2.5/bg/deed.en", StubLine(log))
+            f.mnuWeb.PerformClick()
+            Assert.Equal("xdg-open http://127.0.0.1:1/", StubLine(log))
         Finally
+            Environment.SetEnvironmentVariable("PATH", oldPath)
             f.Close()
             f.Dispose()
         End Try
@@ -140,21 +145,18 @@ Public Class HelpTests
 
 #Region " Helpers "
     ''' <summary>
-    ''' Serves version (Nothing: nothing listens) as version.txt on a free localhost port, points
-    ''' FINDFILE_WEBSITE at it, builds Form1, runs Help > Check for updates and returns the modal
-    ''' windows it opened (each closed).
+    ''' Starts stubs/serve-update-site.sh on a free localhost port over site (Nothing: its own
+    ''' update-site/, "": no server), points FINDFILE_WEBSITE at it, builds Form1, runs Help > Check
+    ''' for updates and returns the modal windows it opened, each handed to onModal and closed.
     ''' </summary>
-    Private Shared Function CheckForUpdatesAgainst(ByVal version As String) As List(Of Form)
+    Private Shared Function CheckForUpdatesAgainst(ByVal site As String, Optional ByVal onModal As Action(Of Form) = Nothing) As List(Of Form)
         Dim l As New TcpListener(IPAddress.Loopback, 0)
         l.Start()
         Dim port As Integer = CType(l.LocalEndpoint, IPEndPoint).Port
         l.Stop()
-        Dim site As String = "http://127.0.0.1:" & port & "/"
         Dim server As Process = Nothing
-        If version IsNot Nothing Then
-            Dim root As String = NewFolder("site")
-            File.WriteAllText(Path.Combine(root, "version.txt"), version & vbLf)
-            Dim psi As New ProcessStartInfo("python3", "-m http.server " & port & " --bind 127.0.0.1 --directory """ & root & """")
+        If site Is Nothing OrElse site <> "" Then
+            Dim psi As New ProcessStartInfo(Path.Combine(Stubs, "serve-update-site.sh"), port & If(site Is Nothing, "", " """ & site & """"))
             psi.UseShellExecute = False
             psi.RedirectStandardError = True
             psi.RedirectStandardOutput = True
@@ -169,10 +171,13 @@ Public Class HelpTests
                                     End Try
                                 End Function, 10))
         End If
-        Environment.SetEnvironmentVariable("FINDFILE_WEBSITE", site)
+        Environment.SetEnvironmentVariable("FINDFILE_WEBSITE", "http://127.0.0.1:" & port & "/")
         Dim f = NewMainForm()
         Try
-            Return WithModal(Sub() f.mnuCheckForUpdates.PerformClick(), Sub(m) m.Close())
+            Return WithModal(Sub() f.mnuCheckForUpdates.PerformClick(), Sub(m)
+                                                                             If onModal IsNot Nothing Then onModal(m)
+                                                                             m.Close()
+                                                                         End Sub)
         Finally
             Environment.SetEnvironmentVariable("FINDFILE_WEBSITE", Nothing)
             f.Close()

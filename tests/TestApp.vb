@@ -9,6 +9,29 @@ Imports System.Threading
 Public Module TestApp
     Private ReadOnly Root As String = Path.Combine(Path.GetTempPath(), "findfile-tests-" & Process.GetCurrentProcess().Id)
 
+    ''' <summary>The repository's stubs/ folder, as the test project's build records it.</summary>
+    Public ReadOnly Stubs As String = Path.GetFullPath(Reflection.Assembly.GetExecutingAssembly().GetCustomAttributes(GetType(Reflection.AssemblyMetadataAttribute), False).Cast(Of Reflection.AssemblyMetadataAttribute)().First(Function(a) a.Key = "Stubs").Value)
+
+    ''' <summary>
+    ''' Puts stubs/ first on PATH, as the README's start command does, and has the stand-ins write
+    ''' their lines to a new log, whose path it returns.
+    ''' </summary>
+    Public Function UseStubs() As String
+        Dim log As String = Path.Combine(NewFolder("stubs"), "log")
+        Environment.SetEnvironmentVariable("STUBS_LOG", log)
+        Dim p As String = Environment.GetEnvironmentVariable("PATH")
+        If Not p.StartsWith(Stubs & Path.PathSeparator) Then Environment.SetEnvironmentVariable("PATH", Stubs & Path.PathSeparator & p)
+        Return log
+    End Function
+
+    ''' <summary>The line a stand-in wrote to log, once one ran; the log is then emptied.</summary>
+    Public Function StubLine(ByVal log As String) As String
+        Assert.True(WaitFor(Function() File.Exists(log) AndAlso File.ReadAllText(log).EndsWith(vbLf), 10), "no stand-in ran")
+        Dim line As String = File.ReadAllText(log).TrimEnd(ChrW(10))
+        File.Delete(log)
+        Return line
+    End Function
+
     ''' <summary>A new empty folder under the test root.</summary>
     Public Function NewFolder(ByVal name As String) As String
         Dim p As String = Path.Combine(Root, name & "-" & Guid.NewGuid().ToString("N").Substring(0, 6))
