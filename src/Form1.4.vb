@@ -156,12 +156,38 @@ Partial Public Class Form1
         SaveIndex()
     End Sub
 
+    ''' <summary>Found rows, each with its search's number, not yet handed to the window.</summary>
+    Private mPendingItems As New List(Of KeyValuePair(Of Integer, ListViewItem))
+
     ''' <summary>
     ''' Adds a found file's row on the window's thread, in the order the tasks found the files;
-    ''' EnableGUI, queued the same way after the last task, runs after every row is in.
+    ''' EnableGUI, queued the same way after the last task, runs after every row is in. Under Mono
+    ''' each call to the window costs more than a row, and a key press waits behind the queued
+    ''' calls, so the rows that gather while the window is busy go in at once, with the count.
     ''' </summary>
     Private Sub AddFoundItem(ByVal item As ListViewItem)
-        OnUI(Sub() lvFiles.Items.Add(item))
+        SyncLock mPendingItems
+            mPendingItems.Add(New KeyValuePair(Of Integer, ListViewItem)(mSearchNo, item))
+            If mPendingItems.Count > 1 Then Exit Sub
+        End SyncLock
+        OnUI(AddressOf AddPendingItems)
+    End Sub
+
+    ''' <summary>Lists the gathered rows of the running search; those of a stopped or older one are dropped.</summary>
+    Private Sub AddPendingItems()
+        Dim items() As ListViewItem
+        SyncLock mPendingItems
+            items = mPendingItems.Where(Function(p) p.Key = mSearchNo).Select(Function(p) p.Value).ToArray()
+            mPendingItems.Clear()
+        End SyncLock
+        If stopSrch Then Exit Sub
+        ' One by one: Mono's AddRange lays the whole list out again after its own EndUpdate.
+        lvFiles.BeginUpdate()
+        For Each item As ListViewItem In items
+            lvFiles.Items.Add(item)
+        Next
+        lvFiles.EndUpdate()
+        lblNum.Text = lvFiles.Items.Count.ToString(FoundPattern)
     End Sub
 #End Region
 

@@ -388,6 +388,12 @@ Partial Public Class Form1
             End If
         End If
 
+        If cboFindStr.Text = "" Then
+            lblsize.Text = GetResourceString("msgAllFiles") & " '" & TempPath & "' ..."
+        Else
+            lblsize.Text = 
+                GetResourceString("msgFileSearch") & " '" & FindWhat & "' -> '" & TempPath & "' ..."
+        End If
         Dim myRWH As RegisteredWaitHandle = Nothing
         Dim myEWH As New AutoResetEvent(False)
         ' The live search in Switch runs on a thread-pool thread, using the same one-shot
@@ -411,12 +417,6 @@ Partial Public Class Form1
         Me.mnuEdit_Fetch.Enabled = False
         Me.mnuEdit_ClearHold.Enabled = False
         Windows.Forms.Application.DoEvents()
-        If cboFindStr.Text = "" Then
-            lblsize.Text = GetResourceString("msgAllFiles") & " '" & TempPath & "' ..."
-        Else
-            lblsize.Text = 
-                GetResourceString("msgFileSearch") & " '" & FindWhat & "' -> '" & TempPath & "' ..."
-        End If
 
     End Sub
 #End Region

@@ -103,7 +103,6 @@ Partial Public Class Form1
 
                     End With
                     NumOfFiles += 1
-                    OnUI(Sub() lblNum.Text = NumOfFiles.ToString(FoundPattern))
                     Application.DoEvents()
                 Next
 
@@ -154,7 +153,6 @@ Partial Public Class Form1
 
                     End With
                     NumOfFiles += 1
-                    OnUI(Sub() lblNum.Text = NumOfFiles.ToString(FoundPattern))
                     Application.DoEvents()
                 Next
 
@@ -233,7 +231,6 @@ Partial Public Class Form1
 
                         End With
                         NumOfFiles += 1
-                        OnUI(Sub() lblNum.Text = NumOfFiles.ToString(FoundPattern))
                         Application.DoEvents()
                     Next
                 Next
@@ -285,7 +282,6 @@ Partial Public Class Form1
 
                         End With
                         NumOfFiles += 1
-                        OnUI(Sub() lblNum.Text = NumOfFiles.ToString(FoundPattern))
                         Application.DoEvents()
                     Next
                 Next
@@ -405,9 +401,8 @@ Partial Public Class Form1
                 Exit Sub
             End Try
 
-            ' Redrawing is frozen only for folders with more matches than RefreshCount, so small
-            ' folders update row by row.
-            If sFileList.Length > RefreshCount Then OnUI(AddressOf lvFiles.BeginUpdate)
+            ' The rows go to the window in batches (AddFoundItem), each listed inside BeginUpdate and
+            ' EndUpdate.
 
             For Each fname As String In sFileList
                 Dim path As String = fname
@@ -463,7 +458,6 @@ Partial Public Class Form1
                             End SyncLock
 
                         End With
-                        OnUI(Sub() lblNum.Text = NumOfFiles.ToString(FoundPattern))
                         Application.DoEvents()
 
                         If Me.stopSrch = True Then
@@ -472,15 +466,10 @@ Partial Public Class Form1
                         End If
                     End If
 
-                    ' While redrawing is frozen, the view is released each time the running total
-                    ' reaches a multiple of 20, so progress stays visible. The count is the total
-                    ' for the whole search, not for this folder.
-                    If sFileList.Length > RefreshCount AndAlso NumOfFiles Mod ThreadNum_20 = 0 Then OnUI(AddressOf lvFiles.EndUpdate)
                 End If
 
             Next
 
-            If sFileList.Length > RefreshCount Then OnUI(AddressOf lvFiles.EndUpdate)
 
             Application.DoEvents()
 
@@ -507,7 +496,6 @@ Partial Public Class Form1
                 Exit Sub
             End Try
 
-            If sFileList.Length > RefreshCount Then OnUI(AddressOf lvFiles.BeginUpdate)
 
             For Each fname As String In sFileList
                 Dim path As String = fname
@@ -554,7 +542,6 @@ Partial Public Class Form1
                             End SyncLock
 
                         End With
-                        OnUI(Sub() lblNum.Text = NumOfFiles.ToString(FoundPattern))
                         Application.DoEvents()
 
                         If Me.stopSrch = True Then
@@ -563,12 +550,10 @@ Partial Public Class Form1
                         End If
                     End If
 
-                    If sFileList.Length > RefreshCount AndAlso NumOfFiles Mod ThreadNum_20 = 0 Then OnUI(AddressOf lvFiles.EndUpdate)
                 End If
 
             Next
 
-            If sFileList.Length > RefreshCount Then OnUI(AddressOf lvFiles.EndUpdate)
 
             Application.DoEvents()
 
