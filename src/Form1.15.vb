@@ -401,16 +401,9 @@ Partial Public Class Form1
 
         Application.DoEvents()
 
-        Dim Str As Stream
-        Try
-            ' File.Create replaces any existing hold file and uses a 1 KB buffer.
-            Str = File.Create(HoldPath, 1024)
-        Catch ex As Exception
-            ' Str is still Nothing here: the create failed, so there is nothing to close.
-            File.Delete(HoldPath)
-            Str = File.Create(HoldPath, 1024)
-        End Try
-        Dim Wrt As New BinaryWriter(Str)
+        ' The hold file is replaced only once the note is confirmed, so Cancel keeps an earlier hold.
+        Dim Str As Stream = Nothing
+        Dim Wrt As BinaryWriter = Nothing
 
         Try
             Dim SfText As String = Me.cboFindStr.Text
@@ -424,6 +417,15 @@ Partial Public Class Form1
                                         GetResourceString("msgHoldUserText"), frmDlgBoxv2.DialogSize.Small)
             dlg.ActiveButton = frmDlgBoxv2.Button.OK
             If dlg.ShowDialog() = Windows.Forms.DialogResult.OK Then
+                Try
+                    ' File.Create replaces any existing hold file and uses a 1 KB buffer.
+                    Str = File.Create(HoldPath, 1024)
+                Catch ex As Exception
+                    ' Str is still Nothing here: the create failed, so there is nothing to close.
+                    File.Delete(HoldPath)
+                    Str = File.Create(HoldPath, 1024)
+                End Try
+                Wrt = New BinaryWriter(Str)
                 ' Hold file layout, read back in this order by Fetch: note, search text, search
                 ' path, Int32 date-filter index, file count as text, then one length-prefixed full
                 ' path per file. Changing the order or a type here breaks Fetch.
@@ -473,13 +475,12 @@ Partial Public Class Form1
 
                 Application.DoEvents()
             Else
-                Wrt.Close()
                 lblsize.Text = GetResourceString("msgReady")
             End If
         Catch ex As Exception
             ShowError(ex, GetResourceString("errUnexpected"))
-            Str.Close()
-            Wrt.Close()
+            If Str IsNot Nothing Then Str.Close()
+            If Wrt IsNot Nothing Then Wrt.Close()
             lblsize.Text = GetResourceString("msgHoldError")
             pb.Value = 0
         End Try

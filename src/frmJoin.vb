@@ -493,10 +493,4 @@ Public Class frmJoin
         Catch exc As Exception
         End Try
     End Sub
-
-    Private Sub lvFiles_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles lvFiles.Leave
-        bUp.Enabled = False
-        bDown.Enabled = False
-        bRem.Enabled = False
-    End Sub
 End Class

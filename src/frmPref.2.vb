@@ -261,12 +261,6 @@ Partial Public Class frmPref
         If TypeOf e Is MouseEventArgs AndAlso CType(e, MouseEventArgs).Button <> MouseButtons.Left Then Exit Sub
         ChooseColor(CType(sender, Label))
     End Sub
-    Private Sub Swatch_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblBG.MouseEnter, lblBG2.MouseEnter, lblHidden.MouseEnter, lblSysF.MouseEnter, lblText.MouseEnter
-        CType(sender, Label).BorderStyle = BorderStyle.Fixed3D
-    End Sub
-    Private Sub Swatch_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblBG.MouseLeave, lblBG2.MouseLeave, lblHidden.MouseLeave, lblSysF.MouseLeave, lblText.MouseLeave
-        CType(sender, Label).BorderStyle = BorderStyle.FixedSingle
-    End Sub
     ''' <summary>
     ''' "Choose colour..." in the context menu of the hidden and system swatches.
     ''' </summary>

@@ -41,21 +41,31 @@ Public Class frmSelectBySize
     End Sub
 
 
+    ''' <summary>
+    ''' The number the box shows. Under Mono, Value can miss the first keystroke typed after an
+    ''' earlier value; a text that is no number gives Value.
+    ''' </summary>
+    Private Shared Function Shown(ByVal box As NumericUpDown) As Decimal
+        Dim d As Decimal
+        If Decimal.TryParse(box.Text, Globalization.NumberStyles.Number, Globalization.CultureInfo.CurrentCulture, d) Then Return d
+        Return box.Value
+    End Function
+
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnClose.Click
 
         Me.Close()
     End Sub
 
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSelect.Click
-        RaiseEvent SelectI(Me, Format(nudFrom.Value), Format(nudTo.Value), cboType.Text, Action.SelectItems)
+        RaiseEvent SelectI(Me, Shown(nudFrom), Shown(nudTo), cboType.Text, Action.SelectItems)
     End Sub
 
     Private Sub btnadd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnadd.Click
-        RaiseEvent SelectI(Me, Format(nudFrom.Value), Format(nudTo.Value), cboType.Text, Action.Add)
+        RaiseEvent SelectI(Me, Shown(nudFrom), Shown(nudTo), cboType.Text, Action.Add)
     End Sub
 
     Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnRemove.Click
-        RaiseEvent SelectI(Me, Format(nudFrom.Value), Format(nudTo.Value), cboType.Text, Action.Remove)
+        RaiseEvent SelectI(Me, Shown(nudFrom), Shown(nudTo), cboType.Text, Action.Remove)
     End Sub
 
     Private Sub llMore_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles llMore.LinkClicked
@@ -65,19 +75,19 @@ Public Class frmSelectBySize
     End Sub
 
     Private Sub mnuExclude_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuExclude.Click
-        RaiseEvent SelectI(Me, nudFrom.Value, nudTo.Value, cboType.Text, Action.Exclude)
+        RaiseEvent SelectI(Me, Shown(nudFrom), Shown(nudTo), cboType.Text, Action.Exclude)
     End Sub
 
     Private Sub mnuInvert_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuInvert.Click
-        RaiseEvent SelectI(Me, nudFrom.Value, nudTo.Value, cboType.Text, Action.Invert)
+        RaiseEvent SelectI(Me, Shown(nudFrom), Shown(nudTo), cboType.Text, Action.Invert)
     End Sub
 
     Private Sub mnuDeselect_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuDeselect.Click
-        RaiseEvent SelectI(Me, nudFrom.Value, nudTo.Value, cboType.Text, Action.Deselect)
+        RaiseEvent SelectI(Me, Shown(nudFrom), Shown(nudTo), cboType.Text, Action.Deselect)
     End Sub
 
     Private Sub mnuSelectAll_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuSelectAll.Click
-        RaiseEvent SelectI(Me, nudFrom.Value, nudTo.Value, cboType.Text, Action.SelectAll)
+        RaiseEvent SelectI(Me, Shown(nudFrom), Shown(nudTo), cboType.Text, Action.SelectAll)
     End Sub
 
     ''' <summary>
