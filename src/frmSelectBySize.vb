@@ -57,15 +57,15 @@ Public Class frmSelectBySize
     End Sub
 
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSelect.Click
-        RaiseEvent SelectI(Me, Shown(nudFrom), Shown(nudTo), cboType.Text, Action.SelectItems)
+        RaiseEvent SelectI(Me, Format(Shown(nudFrom)), Format(Shown(nudTo)), cboType.Text, Action.SelectItems)
     End Sub
 
     Private Sub btnadd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnadd.Click
-        RaiseEvent SelectI(Me, Shown(nudFrom), Shown(nudTo), cboType.Text, Action.Add)
+        RaiseEvent SelectI(Me, Format(Shown(nudFrom)), Format(Shown(nudTo)), cboType.Text, Action.Add)
     End Sub
 
     Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnRemove.Click
-        RaiseEvent SelectI(Me, Shown(nudFrom), Shown(nudTo), cboType.Text, Action.Remove)
+        RaiseEvent SelectI(Me, Format(Shown(nudFrom)), Format(Shown(nudTo)), cboType.Text, Action.Remove)
     End Sub
 
     Private Sub llMore_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles llMore.LinkClicked

@@ -53,8 +53,14 @@ Public Class PrefsTests
         Assert.Empty(msgs)
     End Sub
 
-    ''' <summary>Clicks a colour swatch and picks colour in the colour dialog that opens.</summary>
+    ''' <summary>
+    ''' Points at a colour swatch, which keeps its window (a click must not land on a window that is
+    ''' gone), clicks it and picks colour in the colour dialog that opens.
+    ''' </summary>
     Private Shared Sub PickColour(ByVal p As Find_File.frmPref, ByVal swatch As Label, ByVal colour As Color)
+        Dim window As IntPtr = swatch.Handle
+        GetType(Control).GetMethod("OnMouseEnter", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(swatch, {EventArgs.Empty})
+        Assert.Equal(window, swatch.Handle)
         Answer(Function(d)
                    If d.GetType.Name <> "DialogForm" Then Return False
                    p.cod.Color = colour
@@ -308,6 +314,11 @@ Public Class PrefsTests
             f.mnuLang_BG.PerformClick()
             Assert.Equal("&Предпочитания...", f.mnuPreferences.Text)
             Assert.Equal("Готов", f.lblsize.Text)
+            Assert.Equal("&Търси", f.btnFind.Text)
+            Assert.Equal("Днес", f.cboCreated.Items(0))
+            Assert.Equal("Няма избран файл.", f.GetResourceString("msgNoSelFile"))
+            ' The longer Bulgarian option text moves the second option box to the right.
+            Assert.True(f.ckbInclude.Left >= f.ckbOptimize.Right)
             Preferences(f, Sub(p)
                                Assert.Equal("Предпочитания", p.Text)
                                Assert.Equal("Отказ", p.btnCancel.Text)

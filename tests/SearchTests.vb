@@ -113,6 +113,7 @@ Public Class SearchTests
                     Search(f, t, "o", True)
                     Assert.Equal(tier(1), CInt(Field(f, "temThredNum")))
                     Assert.Equal(want, Listed(f))
+                    Assert.Equal(f.GetResourceString("msgReady"), f.lblsize.Text)
                 Next
             Next
             ' Automatic control: T/a0 has 27 second-level folders, which gives the 25-thread pool.
@@ -128,32 +129,43 @@ Public Class SearchTests
         End Try
     End Sub
 
+    ''' <summary>
+    ''' A walk with no end (two links back to their folder): Esc (one thread) or Stop (optimized), pressed
+    ''' while rows are listing, takes effect at once, no row comes after it, and a second
+    ''' search lists exactly its files.
+    ''' </summary>
     <Fact>
-    Public Sub StopRestoresTheWindowAndASecondSearchWorks()
+    Public Sub StopEndsAnEndlessWalkAtOnceAndASecondSearchWorks()
         Dim t As String = MakeTree()
+        Dim walk As String = NewFolder("walk")
+        For i As Integer = 1 To 50 : File.WriteAllText(Path.Combine(walk, "o" & i & ".txt"), "") : Next
+        For Each link As String In {"up1", "up2"}
+            Process.Start("ln", "-s . """ & Path.Combine(walk, link) & """").WaitForExit()
+        Next
         Dim f = NewMainForm()
         Try
-            ' Stop comes when the first file is listed: Stop in one mode, Esc (the CancelButton) in
-            ' the other.
-            Dim stopped As Boolean
-            AddHandler f.lblNum.TextChanged, Sub()
-                                                 If stopped OrElse Not CBool(Field(f, "SEARCH")) Then Exit Sub
-                                                 stopped = True
-                                                 If f.ckbOptimize.Checked Then
-                                                     GetType(Form).GetMethod("ProcessDialogKey", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f, New Object() {Keys.Escape})
-                                                 Else
-                                                     f.btnStop.PerformClick()
-                                                 End If
-                                                 Assert.True(f.btnFind.Visible AndAlso Not f.btnStop.Visible AndAlso f.cboFindStr.Enabled AndAlso f.mnuReset.Enabled)
-                                             End Sub
             For Each optimized As Boolean In {False, True}
-                stopped = False
-                Search(f, t, "o", optimized)
-                Assert.True(stopped)
+                f.ckbOptimize.Checked = optimized
+                f.lblSpath.Text = walk
+                f.cboFindStr.Text = "o"
+                ' The press comes half a second after Find, queued behind what the search has sent the window.
+                Call New Threading.Thread(Sub()
+                                              Threading.Thread.Sleep(500)
+                                              f.BeginInvoke(New MethodInvoker(Sub()
+                                                                                  If optimized Then
+                                                                                      f.btnStop.PerformClick()
+                                                                                  Else
+                                                                                      GetType(Form).GetMethod("ProcessDialogKey", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f, New Object() {Keys.Escape})
+                                                                                  End If
+                                                                              End Sub))
+                                          End Sub).Start()
+                f.btnFind.PerformClick()
+                Assert.True(WaitFor(Function() f.btnFind.Visible AndAlso Not CBool(Field(f, "SEARCH")), 3), "Stop took no effect")
+                Dim rows As Integer = f.lvFiles.Items.Count
                 WaitFor(Function() False, 1)
-                Assert.False(CBool(Field(f, "SEARCH")))
-                Assert.Equal(t, f.lblSpath.Text)
-                stopped = True
+                Assert.True(rows > 0)
+                Assert.Equal(rows, f.lvFiles.Items.Count)
+                Assert.Equal(walk, f.lblSpath.Text)
                 Search(f, t, "o", optimized)
                 Assert.Equal(Expected(t, "o"), Listed(f))
             Next

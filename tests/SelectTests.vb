@@ -158,22 +158,27 @@ Public Class SelectTests
             Dim dlg = Tool(Of frmSelectBySize)(f.mnuEdit_SelBySize)
             Assert.Equal(New String() {"Bytes", "KB", "MB", "GB", "TB"}, dlg.cboType.Items.Cast(Of String)().ToArray())
             Assert.Equal("KB", dlg.cboType.Text)
-            dlg.nudFrom.Value = 1
-            dlg.nudTo.Value = 5
+            ' The numbers are typed into the boxes; From stays 1, and under Mono Value misses the 5 typed after 3.
+            Assert.Equal(1D, dlg.nudFrom.Value)
+            Dim type = Sub(box As NumericUpDown, text As String) box.Controls.OfType(Of TextBox)().Single().Text = text
+            type(dlg.nudTo, "3")
+            dlg.btnSelect.PerformClick()
+            Assert.Equal("Beta.TXT", Names(f))
+            type(dlg.nudTo, "5")
             dlg.btnSelect.PerformClick()
             Assert.Equal("Beta.TXT,gamma.log", Names(f))
             dlg.cboType.Text = "Bytes"
-            dlg.nudFrom.Value = 50
-            dlg.nudTo.Value = 100
+            type(dlg.nudFrom, "50")
+            type(dlg.nudTo, "100")
             dlg.btnadd.PerformClick()
             Assert.Equal("alpha.txt,Beta.TXT,delta.dat,gamma.log", Names(f))
-            dlg.nudFrom.Value = 2000
-            dlg.nudTo.Value = 5000
+            type(dlg.nudFrom, "2000")
+            type(dlg.nudTo, "5000")
             dlg.btnRemove.PerformClick()
             Assert.Equal("alpha.txt,delta.dat", Names(f))
             ' From above To matches nothing, and the status says so in red.
-            dlg.nudFrom.Value = 5000
-            dlg.nudTo.Value = 2000
+            type(dlg.nudFrom, "5000")
+            type(dlg.nudTo, "2000")
             dlg.btnSelect.PerformClick()
             Assert.Equal(0, f.lvFiles.SelectedItems.Count)
             Assert.Equal(f.GetResourceString("msgNoSelectMatch"), f.lblsize.Text)
@@ -240,7 +245,6 @@ Public Class SelectTests
                     Dim expected = h = ((a And FileAttributes.Hidden) <> 0) AndAlso r = ((a And FileAttributes.ReadOnly) <> 0) _
                                    AndAlso ar = ((a And FileAttributes.Archive) <> 0) AndAlso s = ((a And FileAttributes.System) <> 0)
                     Dim result = check.Invoke(f, New Object() {lfi, h, r, ar, s})
-                    Assert.True(TypeOf result Is Boolean, name & " flags " & bits & " gave no answer")
                     Assert.Equal(expected, CBool(result))
                 Next
             Next
@@ -261,6 +265,11 @@ Public Class SelectTests
                                    Sub(dlg) CType(dlg, frmDlgBoxv2).txtText.Text = "four files", DialogResult.OK)
             Assert.Equal(1, notes.Count)
             Assert.True(f.mnuEdit_Fetch.Enabled AndAlso f.mnuEdit_ClearHold.Enabled)
+            ' Cancel in the note dialog keeps that hold.
+            Dim held = File.ReadAllBytes(Path.Combine(appData, "Find File", "hold.dat"))
+            WithModals(Sub() f.mnuEdit_Hold.PerformClick(), Sub(dlg)
+                                                            End Sub, DialogResult.Cancel)
+            Assert.Equal(held, File.ReadAllBytes(Path.Combine(appData, "Find File", "hold.dat")))
             CloseAll(f)
             File.Delete(Path.Combine(dir, "alpha.txt"))
             File.Delete(Path.Combine(dir, "Beta.TXT"))

@@ -1,6 +1,6 @@
 ''' <summary>
 ''' The program's start: Form1 built as Main builds it, with its layout, texts, menus and start states
-''' from Form1.resx, its language switch (Form1.bg.resx) and Quit.
+''' from Form1.resx, and Quit (the language switch is in PrefsTests).
 ''' </summary>
 Public Class StartTests
 
@@ -59,29 +59,6 @@ Public Class StartTests
             Assert.True(f.IsDisposed OrElse Not f.Visible)
         Finally
             If Not f.IsDisposed Then f.Close()
-            f.Dispose()
-        End Try
-    End Sub
-
-    <Fact>
-    Public Sub LanguageMenuSwitchesTheWindowToBulgarianAndBack()
-        Dim f = NewMainForm()
-        Try
-            f.mnuLang_BG.PerformClick()
-            Assert.True(f.mnuLang_BG.Checked)
-            Assert.Equal("&Файл", f.mnuFileMain.Text)
-            Assert.Equal("&Търси", f.btnFind.Text)
-            Assert.Equal("Име", f.chFileName.Text)
-            ' The longer Bulgarian option text moves the second option box to the right.
-            Assert.True(f.ckbInclude.Left >= f.ckbOptimize.Right)
-
-            f.mnuLang_Invariant.PerformClick()
-            Assert.Equal("&File", f.mnuFileMain.Text)
-            Assert.Equal("&Find", f.btnFind.Text)
-            Assert.Equal("Name", f.chFileName.Text)
-            Assert.True(f.ckbInclude.Left >= f.ckbOptimize.Right)
-        Finally
-            f.Close()
             f.Dispose()
         End Try
     End Sub

@@ -96,6 +96,17 @@ Public Class ToolsTests
             Assert.Equal({"data.bin_1.prt", "data.bin_2.prt", "data.bin_3.prt", "data.bin_4.prt"},
                          join.lvFiles.Items.Cast(Of ListViewItem)().Select(Function(i) i.Text))
             Assert.Equal(Path.Combine(outDir, "data.bin"), join.txtOut.Text)
+            ' The list loses the focus before a toolbar button acts, as under Mono; Up then Down.
+            join.lvFiles.Focus()
+            join.lvFiles.Items(2).Selected = True
+            join.txtOut.Focus()
+            Application.DoEvents()
+            Assert.True(join.bUp.Enabled AndAlso join.bDown.Enabled AndAlso join.bRem.Enabled)
+            Dim press = GetType(ToolBar).GetMethod("OnButtonClick", BindingFlags.NonPublic Or BindingFlags.Instance)
+            press.Invoke(join.tb, {New ToolBarButtonClickEventArgs(join.bUp)})
+            Assert.Equal("data.bin_3.prt", join.lvFiles.Items(1).Text)
+            press.Invoke(join.tb, {New ToolBarButtonClickEventArgs(join.bDown)})
+            Assert.Equal("data.bin_3.prt", join.lvFiles.Items(2).Text)
             seen = AnswerDialogs(Sub()
                                      join.btnJoin.PerformClick()
                                      WaitFor(Function() join.IsDisposed)
