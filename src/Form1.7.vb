@@ -470,7 +470,6 @@ Partial Public Class Form1
 
             Next
 
-
             Application.DoEvents()
 
 
@@ -495,7 +494,6 @@ Partial Public Class Form1
                 OnUI(AddressOf lvFiles.EndUpdate)
                 Exit Sub
             End Try
-
 
             For Each fname As String In sFileList
                 Dim path As String = fname
@@ -553,7 +551,6 @@ Partial Public Class Form1
                 End If
 
             Next
-
 
             Application.DoEvents()
 

@@ -254,7 +254,6 @@ Partial Public Class Form1
 
     Private NewText As String
     Private SettingsExt As String
-    Private RefreshCount As Integer
     Private AutomaticThreadControl As Boolean
     Private IXS As IndexService
     Private Selecting As Boolean
