@@ -388,11 +388,10 @@ Partial Public Class Form1
                 myItem.SubItems.Add(Me.FormatSize(.Length))
                 ' The month is written as its full name in the current UI culture.
                 myItem.SubItems.Add(.LastWriteTime.ToString("dd/MMMM/yyyy", currentCulture))
-                Me.lvFiles.Items.Add(myItem)
+                AddFoundItem(myItem)
                 Me.NumOfFiles += 1
             End SyncLock
         End With
-        Me.lblNum.Text = Me.NumOfFiles.ToString(FoundPattern)
         ' Lets the form repaint and handle clicks between rows. Handlers such as Stop can
         ' therefore run while this row's caller is still in its loop.
         Application.DoEvents()

@@ -108,6 +108,7 @@ Partial Public Class Form1
     ''' Undoes what Find and Find_Optimized change while a search runs.
     ''' </summary>
     Private Sub RestoreGUI()
+        AddPendingItems()
         SEARCH = False
         btnFind.Visible = True
         btnStop.Visible = False
@@ -158,17 +159,22 @@ Partial Public Class Form1
 
     ''' <summary>Found rows, each with its search's number, not yet handed to the window.</summary>
     Private mPendingItems As New List(Of KeyValuePair(Of Integer, ListViewItem))
+    ''' <summary>Whether a call to AddPendingItems is queued, and when rows were last listed.</summary>
+    Private mListingQueued As Boolean, mListedAt As Date
 
     ''' <summary>
     ''' Adds a found file's row on the window's thread, in the order the tasks found the files;
     ''' EnableGUI, queued the same way after the last task, runs after every row is in. Under Mono
     ''' each call to the window costs more than a row, and a key press waits behind the queued
     ''' calls, so the rows that gather while the window is busy go in at once, with the count.
+    ''' Rows that the window's thread finds itself (FillPathsCollection, or the index in AddFile)
+    ''' go in every 200 ms, and the last of them when the search ends (RestoreGUI).
     ''' </summary>
     Private Sub AddFoundItem(ByVal item As ListViewItem)
         SyncLock mPendingItems
             mPendingItems.Add(New KeyValuePair(Of Integer, ListViewItem)(mSearchNo, item))
-            If mPendingItems.Count > 1 Then Exit Sub
+            If mListingQueued OrElse (Not Me.InvokeRequired AndAlso Date.UtcNow < mListedAt.AddMilliseconds(200)) Then Exit Sub
+            mListingQueued = True
         End SyncLock
         OnUI(AddressOf AddPendingItems)
     End Sub
@@ -179,6 +185,8 @@ Partial Public Class Form1
         SyncLock mPendingItems
             items = mPendingItems.Where(Function(p) p.Key = mSearchNo).Select(Function(p) p.Value).ToArray()
             mPendingItems.Clear()
+            mListingQueued = False
+            mListedAt = Date.UtcNow
         End SyncLock
         If stopSrch Then Exit Sub
         ' One by one: Mono's AddRange lays the whole list out again after its own EndUpdate.

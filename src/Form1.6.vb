@@ -622,6 +622,14 @@ Partial Public Class Form1
 
         lvFiles.EndUpdate()
     End Sub
+    ''' <summary>
+    ''' Esc stops a search as the Stop button, the form's CancelButton, does. While the window's
+    ''' thread lists rows, Mono's Application.DoEvents hands a key to the focused control without
+    ''' the dialog-key step, so the key reaches the form only here, through KeyPreview.
+    ''' </summary>
+    Private Sub Form1_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
+        If e.KeyCode = Keys.Escape AndAlso btnStop.Visible Then btnStop.PerformClick()
+    End Sub
 #End Region
 
 

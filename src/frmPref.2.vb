@@ -261,6 +261,12 @@ Partial Public Class frmPref
         If TypeOf e Is MouseEventArgs AndAlso CType(e, MouseEventArgs).Button <> MouseButtons.Left Then Exit Sub
         ChooseColor(CType(sender, Label))
     End Sub
+    Private Sub Swatch_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblBG.MouseEnter, lblBG2.MouseEnter, lblHidden.MouseEnter, lblSysF.MouseEnter, lblText.MouseEnter
+        CType(sender, Label).Cursor = Cursors.Hand
+    End Sub
+    Private Sub Swatch_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblBG.MouseLeave, lblBG2.MouseLeave, lblHidden.MouseLeave, lblSysF.MouseLeave, lblText.MouseLeave
+        CType(sender, Label).Cursor = Cursors.Default
+    End Sub
     ''' <summary>
     ''' "Choose colour..." in the context menu of the hidden and system swatches.
     ''' </summary>

@@ -14,12 +14,13 @@ Public Class ActionsTests
                             End Function).ToArray()
     End Function
 
-    ''' <summary>Lists the files as a search lists them (AddFile) and selects the rows given.</summary>
+    ''' <summary>Lists the files as a search lists them (AddFile, and AddPendingItems at its end) and selects the rows given.</summary>
     Private Shared Sub List(ByVal f As Find_File.Form1, ByVal files() As String, ByVal ParamArray rows() As Integer)
         Dim addFile = GetType(Find_File.Form1).GetMethod("AddFile", BindingFlags.Instance Or BindingFlags.NonPublic)
         For Each p As String In files
             addFile.Invoke(f, {p})
         Next
+        GetType(Find_File.Form1).GetMethod("AddPendingItems", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(f, Nothing)
         SelectRows(f, rows)
     End Sub
 

@@ -54,13 +54,14 @@ Public Class PrefsTests
     End Sub
 
     ''' <summary>
-    ''' Points at a colour swatch, which keeps its window (a click must not land on a window that is
-    ''' gone), clicks it and picks colour in the colour dialog that opens.
+    ''' Points at a colour swatch, which shows the hand and keeps its window (a click must not land on
+    ''' a window that is gone), clicks it and picks colour in the colour dialog that opens.
     ''' </summary>
     Private Shared Sub PickColour(ByVal p As Find_File.frmPref, ByVal swatch As Label, ByVal colour As Color)
         Dim window As IntPtr = swatch.Handle
         GetType(Control).GetMethod("OnMouseEnter", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(swatch, {EventArgs.Empty})
         Assert.Equal(window, swatch.Handle)
+        Assert.Equal(Cursors.Hand, swatch.Cursor)
         Answer(Function(d)
                    If d.GetType.Name <> "DialogForm" Then Return False
                    p.cod.Color = colour

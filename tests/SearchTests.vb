@@ -132,7 +132,8 @@ Public Class SearchTests
     ''' <summary>
     ''' A walk with no end (two links back to their folder): Esc (one thread) or Stop (optimized), pressed
     ''' while rows are listing, takes effect at once, no row comes after it, and a second
-    ''' search lists exactly its files.
+    ''' search lists exactly its files. Then rows that the optimized search finds on the window's
+    ''' thread: they list about as fast as the one-thread search's, and Esc stops them.
     ''' </summary>
     <Fact>
     Public Sub StopEndsAnEndlessWalkAtOnceAndASecondSearchWorks()
@@ -169,6 +170,40 @@ Public Class SearchTests
                 Search(f, t, "o", optimized)
                 Assert.Equal(Expected(t, "o"), Listed(f))
             Next
+            ' Ten folders of 150 "big" and 1,350 "bulk" files: the optimized search lists them on
+            ' the window's thread (FillPathsCollection), in a few times the one-thread search's time.
+            Dim big As String = NewFolder("big")
+            For d As Integer = 0 To 9
+                Directory.CreateDirectory(Path.Combine(big, "d" & d))
+                For i As Integer = 1 To 1500 : File.WriteAllText(Path.Combine(big, "d" & d, If(i <= 150, "big", "bulk") & i), "") : Next
+            Next
+            Dim took = Function(optimized As Boolean) As Double
+                           Dim w = Stopwatch.StartNew()
+                           Search(f, big, "big", optimized)
+                           Assert.Equal(1500, f.lvFiles.Items.Count)
+                           Return w.Elapsed.TotalSeconds
+                       End Function
+            Dim oneThread As Double = took(False)
+            ' The second optimized search first lists the rows the first one stored (GP.IndexSearches).
+            For Each optimizedTime As Double In {took(True), took(True)}
+                Assert.True(optimizedTime < 5 * oneThread, String.Format("{0:0.00} s against {1:0.00} s", optimizedTime, oneThread))
+            Next
+            ' Esc half a second into a search of all 15,000, handed straight to the focused
+            ' control's window, as Mono's DoEvents hands it while the window's thread lists rows.
+            Dim running As Boolean
+            Call New Threading.Thread(Sub()
+                                          Threading.Thread.Sleep(500)
+                                          f.BeginInvoke(New MethodInvoker(Sub()
+                                                                              running = CBool(Field(f, "SEARCH"))
+                                                                              GetType(Control).GetMethod("WndProc", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f.ActiveControl, New Object() {Message.Create(f.ActiveControl.Handle, &H100, New IntPtr(Keys.Escape), IntPtr.Zero)})
+                                                                          End Sub))
+                                      End Sub).Start()
+            f.cboFindStr.Text = "b"
+            f.btnFind.PerformClick()
+            Assert.True(WaitFor(Function() running AndAlso f.btnFind.Visible AndAlso Not CBool(Field(f, "SEARCH")), 1), "Esc took no effect")
+            Assert.True(f.lvFiles.Items.Count < 15000)
+            Search(f, big, "big", True)
+            Assert.Equal(1500, f.lvFiles.Items.Count)
         Finally
             Close(f)
         End Try
