@@ -313,7 +313,6 @@ Partial Public Class Form1
         Try
             i = 0
             fp = ""
-            lvFiles.BeginUpdate()
             For i = 0 To aFiles.Length - 1
                 fp = aFiles(i)
                 If fp <> "" Then
@@ -331,18 +330,11 @@ Partial Public Class Form1
                             End If
                         End If
 
-                        ' Every 80th index (0, 80, 160 ...) ends the batched update, so the list
-                        ' can repaint during a long load.
-                        If i Mod 80 = 0 Then
-                            lvFiles.EndUpdate()
-                        End If
                     End If
                 End If
             Next
-            lvFiles.EndUpdate()
         Catch ex As Exception
             ShowError(ex, GetResourceString("errUnexpected"))
-            lvFiles.EndUpdate()
         End Try
     End Sub
 #End Region
