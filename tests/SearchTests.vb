@@ -70,6 +70,14 @@ Public Class SearchTests
         Assert.True(WaitFor(Function() f.btnFind.Visible AndAlso Not CBool(Field(f, "SEARCH"))), "the search did not finish")
     End Sub
 
+    ''' <summary>Runs press on the window's thread half a second from now, queued behind what a search has sent the window.</summary>
+    Private Shared Sub HalfASecondLater(ByVal f As Find_File.Form1, ByVal press As MethodInvoker)
+        Call New Threading.Thread(Sub()
+                                      Threading.Thread.Sleep(500)
+                                      f.BeginInvoke(press)
+                                  End Sub).Start()
+    End Sub
+
     Private Shared Sub Close(ByVal f As Find_File.Form1)
         WaitFor(Function() f.btnFind.Visible, 5)
         Threading.Thread.Sleep(200)
@@ -149,17 +157,13 @@ Public Class SearchTests
                 f.ckbOptimize.Checked = optimized
                 f.lblSpath.Text = walk
                 f.cboFindStr.Text = "o"
-                ' The press comes half a second after Find, queued behind what the search has sent the window.
-                Call New Threading.Thread(Sub()
-                                              Threading.Thread.Sleep(500)
-                                              f.BeginInvoke(New MethodInvoker(Sub()
-                                                                                  If optimized Then
-                                                                                      f.btnStop.PerformClick()
-                                                                                  Else
-                                                                                      GetType(Form).GetMethod("ProcessDialogKey", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f, New Object() {Keys.Escape})
-                                                                                  End If
-                                                                              End Sub))
-                                          End Sub).Start()
+                HalfASecondLater(f, Sub()
+                                        If optimized Then
+                                            f.btnStop.PerformClick()
+                                        Else
+                                            GetType(Form).GetMethod("ProcessDialogKey", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f, New Object() {Keys.Escape})
+                                        End If
+                                    End Sub)
                 f.btnFind.PerformClick()
                 Assert.True(WaitFor(Function() f.btnFind.Visible AndAlso Not CBool(Field(f, "SEARCH")), 3), "Stop took no effect")
                 Dim rows As Integer = f.lvFiles.Items.Count
@@ -191,13 +195,10 @@ Public Class SearchTests
             ' Esc half a second into a search of all 15,000, handed straight to the focused
             ' control's window, as Mono's DoEvents hands it while the window's thread lists rows.
             Dim running As Boolean
-            Call New Threading.Thread(Sub()
-                                          Threading.Thread.Sleep(500)
-                                          f.BeginInvoke(New MethodInvoker(Sub()
-                                                                              running = CBool(Field(f, "SEARCH"))
-                                                                              GetType(Control).GetMethod("WndProc", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f.ActiveControl, New Object() {Message.Create(f.ActiveControl.Handle, &H100, New IntPtr(Keys.Escape), IntPtr.Zero)})
-                                                                          End Sub))
-                                      End Sub).Start()
+            HalfASecondLater(f, Sub()
+                                    running = CBool(Field(f, "SEARCH"))
+                                    GetType(Control).GetMethod("WndProc", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f.ActiveControl, New Object() {Message.Create(f.ActiveControl.Handle, &H100, New IntPtr(Keys.Escape), IntPtr.Zero)})
+                                End Sub)
             f.cboFindStr.Text = "b"
             f.btnFind.PerformClick()
             Assert.True(WaitFor(Function() running AndAlso f.btnFind.Visible AndAlso Not CBool(Field(f, "SEARCH")), 1), "Esc took no effect")
