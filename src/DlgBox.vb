@@ -76,9 +76,9 @@ Public Class DlgBox
         dlg.ShowInTaskbar = False
 
         'show dialog
+        dlg.ActiveControl = txt
+        txt.SelectAll()
         dlg.ShowDialog()
-        txt.Focus()
-        txt.Select(0, 1000)
         ' ShowDialog has already returned, so this is the user's final choice.
         If dlg.DialogResult = DialogResult.OK Then
             result = txt.Text
@@ -139,9 +139,9 @@ Public Class DlgBox
         dlg.ShowInTaskbar = False
 
         'show dialog
+        dlg.ActiveControl = txt
+        txt.SelectAll()
         dlg.ShowDialog()
-        txt.Focus()
-        txt.Select(0, 100)
         If dlg.DialogResult = DialogResult.OK Then
             result = txt.Text
             dlg.Dispose()
