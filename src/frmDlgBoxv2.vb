@@ -34,11 +34,11 @@ Public Class frmDlgBoxv2
         ElseIf aSize = DialogSize.VeryBig Then
             Me.Size = New System.Drawing.Size(648, 176)
         ElseIf aSize = DialogSize.AutoSize Then
-            ' Width follows the length of aText: up to 20 chars gives 248, 60 to 90 gives 432,
+            ' Width follows the length of aText: up to 20 chars gives 248, 21 to 90 gives 432,
             ' over 90 gives 648. Height is 176 for every size.
             If aText.Length <= 20 Then
                 Me.Size = New System.Drawing.Size(248, 176)
-            ElseIf aText.Length > 59 And aText.Length <= 90 Then
+            ElseIf aText.Length > 20 And aText.Length <= 90 Then
                 Me.Size = New System.Drawing.Size(432, 176)
             ElseIf aText.Length > 90 Then
                 Me.Size = New System.Drawing.Size(648, 176)
