@@ -94,6 +94,8 @@ Partial Public Class Form1
                     Favorites.Clear()
                     Application.DoEvents()
                     For Each lvi In frmFv.lvFav.Items
+                        ' A row closed with OK while still unnamed is not kept.
+                        If lvi.Text.Trim.Length = 0 Then Continue For
                         ' FavoriteDir is a value type, so Nothing clears the fields left from the
                         ' previous row before the new name and folder are set.
                         Di = Nothing

@@ -80,6 +80,11 @@ Public Class frmFavorites
                 End If
             Next
         End If
+        If e.Label Is Nothing AndAlso lvFav.Items(e.Item).Text.Trim.Length = 0 Then
+            lvFav.Items(e.Item).BeginEdit()
+            e.CancelEdit = True
+            Exit Sub
+        End If
         ChangedFlag = True
         btnAdd.Select()
     End Sub

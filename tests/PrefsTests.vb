@@ -299,6 +299,25 @@ Public Class PrefsTests
             msgs = AddFavourite(f, NewFolder("beta"), "  ", Nothing)
             Assert.Equal({"Add to favourites: Type a name for the favourite folder."}, msgs.ToArray())
             Assert.Equal({"Alpha"}, FavouriteMenu(f).Select(Function(m) m.Text).ToArray())
+            ' A folder added in the manager and left unnamed (Esc, then OK) is not kept.
+            Assert.Empty(Answer(Function(d)
+                                    Dim fv = TryCast(d, Find_File.frmFavorites)
+                                    If fv Is Nothing Then Return False
+                                    fv.fd.SelectedPath = NewFolder("gamma")
+                                    Answer(Function(b)
+                                               If b.GetType.Name <> "DialogForm" Then Return False
+                                               b.Controls.OfType(Of Button)().First(Function(x) x.Text = "OK").PerformClick()
+                                               Return True
+                                           End Function, Sub() fv.btnAdd.PerformClick())
+                                    Assert.Equal(2, fv.lvFav.Items.Count)
+                                    Dim ic = GetType(ListView).GetField("item_control", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(fv.lvFav)
+                                    Dim box = CType(ic.GetType.GetField("edit_text_box", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(ic), TextBox)
+                                    GetType(Control).GetMethod("OnKeyDown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(box, {New KeyEventArgs(Keys.Escape)})
+                                    Application.DoEvents()
+                                    fv.btnOK.PerformClick()
+                                    Return True
+                                End Function, Sub() f.mnuPath_Favs_Manage.PerformClick()))
+            Assert.Equal({"Alpha"}, FavouriteMenu(f).Select(Function(m) m.Text).ToArray())
         Finally
             f.Close() : f.Dispose()
         End Try
