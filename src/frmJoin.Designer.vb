@@ -398,7 +398,8 @@ Partial Class frmJoin
         '
         'frmJoin
         '
-        Me.AcceptButton = Me.btnCancel
+        Me.AcceptButton = Me.btnJoin
+        Me.CancelButton = Me.btnCancel
         Me.AccessibleDescription = resources.GetString("$this.AccessibleDescription")
         Me.AccessibleName = resources.GetString("$this.AccessibleName")
         Me.AutoScaleBaseSize = CType(resources.GetObject("$this.AutoScaleBaseSize"), System.Drawing.Size)

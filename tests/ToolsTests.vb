@@ -217,6 +217,10 @@ Public Class ToolsTests
             Dim join = OpenForm(Of Find_File.frmJoin)()
             Dim seen = AnswerDialogs(Sub() join.btnJoin.PerformClick())
             Assert.Equal({"Join parts"}, seen)
+            ' Enter in the output box is the Join button too.
+            Dim enter = Message.Create(join.txtOut.Handle, &H100, New IntPtr(Keys.Enter), IntPtr.Zero)
+            Assert.Equal({"Join parts"}, AnswerDialogs(Sub() join.txtOut.PreProcessMessage(enter)))
+            Assert.False(join.IsDisposed)
             Assert.False(File.Exists(Path.Combine(dir, "x.txt")))
             Assert.True(File.Exists(part))
         Finally
