@@ -158,8 +158,7 @@ Partial Public Class Form1
     End Sub
 
     ''' <summary>
-    ''' Opens all selected files with one program, chosen in frmOpenMulti. The form is modeless:
-    ''' its Browse button carries DialogResult.Cancel and would close a modal dialog.
+    ''' Opens all selected files with one program, chosen in the modeless frmOpenMulti.
     ''' </summary>
     Private Sub cmnuOpenWithMulti_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmnuOpenWithMulti.Click
         Dim aFiles() As ListFileInfo = Me.GetSelectedFiles()

@@ -1961,7 +1961,7 @@ Partial Public Class Form1
         '
         'ofd
         '
-        Me.ofd.DefaultExt = "*.exe"
+        Me.ofd.DefaultExt = "exe"
         Me.ofd.Filter = resources.GetString("ofd.Filter")
         Me.ofd.RestoreDirectory = True
         Me.ofd.Title = resources.GetString("ofd.Title")
@@ -2122,7 +2122,7 @@ Partial Public Class Form1
         '
         'sfd
         '
-        Me.sfd.DefaultExt = "*.txt"
+        Me.sfd.DefaultExt = "txt"
         Me.sfd.FileName = "Export"
         Me.sfd.Filter = resources.GetString("sfd.Filter")
         Me.sfd.RestoreDirectory = True

@@ -195,7 +195,7 @@ Partial Class frmOpenMulti
         Me.btnBrowse.Anchor = CType(resources.GetObject("btnBrowse.Anchor"), System.Windows.Forms.AnchorStyles)
         Me.btnBrowse.BackgroundImage = CType(resources.GetObject("btnBrowse.BackgroundImage"), System.Drawing.Image)
         Me.btnBrowse.Cursor = System.Windows.Forms.Cursors.Hand
-        Me.btnBrowse.DialogResult = System.Windows.Forms.DialogResult.Cancel
+        Me.btnBrowse.DialogResult = System.Windows.Forms.DialogResult.None
         Me.btnBrowse.Dock = CType(resources.GetObject("btnBrowse.Dock"), System.Windows.Forms.DockStyle)
         Me.btnBrowse.Enabled = CType(resources.GetObject("btnBrowse.Enabled"), Boolean)
         Me.btnBrowse.FlatStyle = CType(resources.GetObject("btnBrowse.FlatStyle"), System.Windows.Forms.FlatStyle)
@@ -215,7 +215,7 @@ Partial Class frmOpenMulti
         '
         'ofd
         '
-        Me.ofd.DefaultExt = "*.exe"
+        Me.ofd.DefaultExt = "exe"
         Me.ofd.Filter = resources.GetString("ofd.Filter")
         Me.ofd.RestoreDirectory = True
         Me.ofd.Title = resources.GetString("ofd.Title")

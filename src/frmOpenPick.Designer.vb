@@ -101,7 +101,7 @@ Partial Class frmOpenPick
         '
         'ofd
         '
-        Me.ofd.DefaultExt = "*.exe"
+        Me.ofd.DefaultExt = "exe"
         Me.ofd.Filter = resources.GetString("ofd.Filter")
         Me.ofd.RestoreDirectory = True
         Me.ofd.Title = resources.GetString("ofd.Title")

@@ -325,7 +325,7 @@ Partial Public Class frmPref
         Me.chbActivateMain.Text = resources.GetString("chbActivateMain.Text")
         Me.chbActivateMain.TextAlign = CType(resources.GetObject("chbActivateMain.TextAlign"), System.Drawing.ContentAlignment)
         Me.chbActivateMain.Visible = CType(resources.GetObject("chbActivateMain.Visible"), Boolean)
-        Me.[of].DefaultExt = "*.txt"
+        Me.[of].DefaultExt = "txt"
         Me.[of].Filter = resources.GetString("of.Filter")
         Me.[of].RestoreDirectory = True
         Me.[of].Title = resources.GetString("of.Title")
