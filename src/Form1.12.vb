@@ -347,8 +347,10 @@ Partial Public Class Form1
 
 			For Each lvi In lvFiles.Items
 				With lvi
-					' Folder text and file name are joined here with no separator added.
-					Dim aFile As String = .SubItems(1).Text + .Text
+					' Folder text and file name are joined, with a separator added only when the folder text lacks one.
+					Dim aFile As String = .SubItems(1).Text
+					If Not aFile.EndsWith(Path.DirectorySeparatorChar) Then aFile += Path.DirectorySeparatorChar
+					aFile += .Text
 					If aFile.StartsWith("Drive ") = True Then aFile = aFile.Substring(6)
 					If File.Exists(aFile) = False Then
 						'Remove Item
@@ -402,7 +404,9 @@ Partial Public Class Form1
 
             For Each lvi In lvFiles.Items
                 With lvi
-                    Dim aFile As String = .SubItems(1).Text + .Text
+                    Dim aFile As String = .SubItems(1).Text
+                    If Not aFile.EndsWith(Path.DirectorySeparatorChar) Then aFile += Path.DirectorySeparatorChar
+                    aFile += .Text
                     If aFile.StartsWith("Drive ") = True Then aFile = aFile.Substring(6)
                     If File.Exists(aFile) = False Then
                         'Remove Item
@@ -452,7 +456,11 @@ Partial Public Class Form1
 				Me.lblsize.Text = Me.GetResourceString("msgReady")
 				Try
 					With Me.lvFiles
-						Me.ManagePath = .SelectedItems(0).SubItems(1).Text + .SelectedItems(0).Text
+						If (.SelectedItems(0).SubItems(1).Text.EndsWith(Path.DirectorySeparatorChar)) Then
+							Me.ManagePath = .SelectedItems(0).SubItems(1).Text + .SelectedItems(0).Text
+						Else
+							Me.ManagePath = .SelectedItems(0).SubItems(1).Text + Path.DirectorySeparatorChar + .SelectedItems(0).Text
+						End If
 						If Me.ManagePath.StartsWith("Drive ") = True Then Me.ManagePath = Me.ManagePath.Substring(6)
 						Me.nameInx = .SelectedIndices(0)
 					End With

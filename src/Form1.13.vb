@@ -22,7 +22,7 @@ Partial Public Class Form1
                 For Each LI As ListViewItem In lvFiles.SelectedItems
                     With LI
                         Dim s As String
-                        s = LI.SubItems(1).Text & LI.Text
+                        s = Path.Combine(LI.SubItems(1).Text, LI.Text)
                         ' Folder entries in the list carry a "Drive " prefix of 6 characters,
                         ' which is dropped to leave a usable path.
                         If s.StartsWith("Drive ") Then s = s.Substring(6)
@@ -46,7 +46,7 @@ Partial Public Class Form1
                 For Each LI As ListViewItem In lvFiles.Items
                     With LI
                         Dim s As String
-                        s = LI.SubItems(1).Text & LI.Text
+                        s = Path.Combine(LI.SubItems(1).Text, LI.Text)
                         If s.StartsWith("Drive ") Then s = s.Substring(6)
                         L = New ListFileInfo With {.FullName = s, .FileName = LI.Text, .ListIndex = LI.Index, .Size = LI.SubItems(2).Text}
                         FI(I) = L
@@ -67,7 +67,7 @@ Partial Public Class Form1
                 For Each LI As ListViewItem In lvFiles.Items
                     With LI
                         Dim s As String
-                        s = LI.SubItems(1).Text & LI.Text
+                        s = Path.Combine(LI.SubItems(1).Text, LI.Text)
                         If s.StartsWith("Drive ") Then s = s.Substring(6)
                         file(I) = s
                         I += 1

@@ -805,7 +805,7 @@ Partial Public Class Form1
             Application.DoEvents()
             ' SelectedItems(0) needs at least one selected row.
             With Me.lvFiles.SelectedItems(0)
-                ManagePath = .SubItems(1).Text & .Text
+                ManagePath = Path.Combine(.SubItems(1).Text, .Text)
                 ' Turns the "Drive C:\" form used for root files back into a real path: "Drive
                 ' C:\" plus "a.txt" gives "C:\a.txt". "Drive " is 6 characters.
                 If ManagePath.StartsWith("Drive ") Then
@@ -822,7 +822,7 @@ Partial Public Class Form1
 
             For Each flw As ListViewItem In lvFiles.SelectedItems
                 With flw
-                    ManagePath = .SubItems(1).Text & .Text
+                    ManagePath = Path.Combine(.SubItems(1).Text, .Text)
                     If ManagePath.StartsWith("Drive ") Then
                         ' ManagePath ends up holding the last selected file's path after this
                         ' loop.

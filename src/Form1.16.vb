@@ -333,7 +333,7 @@ Restart:
         Dim I As Integer = 0
         For Each lvi As ListViewItem In lvFiles.SelectedItems
             With lvi
-                CSPath = .SubItems(1).Text + .Text
+                CSPath = Path.Combine(.SubItems(1).Text, .Text)
                 ' Same "Drive " prefix handling as in lvFiles_ItemDrag.
                 If CSPath.StartsWith("Drive ") Then
                     CSPath = CSPath.Substring(6)
@@ -547,7 +547,7 @@ Restart:
             RemoveUnexistingFilesNoMsg()
             For Each lvi As ListViewItem In lvFiles.SelectedItems
                 With lvi
-                    tmpFile = .SubItems(1).Text + .Text
+                    tmpFile = Path.Combine(.SubItems(1).Text, .Text)
                     ' Items listed at a drive root carry a "Drive " prefix; dropping its 6
                     ' characters gives the real path, e.g. "Drive C:\a.bin" becomes "C:\a.bin".
                     If tmpFile.StartsWith("Drive ") Then
