@@ -555,7 +555,7 @@ Partial Public Class Form1
 
 #Region " Reset Button "
 
-	Private Sub MenuItem17_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuReset.Click
+	Private Sub mnuReset_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuReset.Click
 
 		' The reset runs once per RESET cycle. The flag is set at the end, so later clicks do
 		' nothing until RESET is cleared.
@@ -761,7 +761,7 @@ Partial Public Class Form1
 		Me.ViewFile(Me.ManagePath)
 	End Sub
 
-	Private Sub MenuItem2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuFile_OpenWith.Click
+	Private Sub mnuFile_OpenWith_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuFile_OpenWith.Click
 		Me.lblsize.Text = Me.GetResourceString("msgReady")
 
 
@@ -785,7 +785,7 @@ Partial Public Class Form1
 		End If
 	End Sub
 
-	Private Sub MenuItem7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmnuViewFile.Click
+	Private Sub cmnuViewFile_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmnuViewFile.Click
 		Me.ViewFile(Me.ManagePath)
 	End Sub
 
@@ -793,11 +793,11 @@ Partial Public Class Form1
 		Me.ViewFile(Me.ManagePath)
 	End Sub
 
-	Private Sub MenuItem10_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmnuRenameSingle.Click
+	Private Sub cmnuRenameSingle_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmnuRenameSingle.Click
 		Me.RenameFile(Me.ManagePath, Nothing)
 	End Sub
 
-	Private Sub MenuItem11_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmnuDelSingle.Click
+	Private Sub cmnuDelSingle_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmnuDelSingle.Click
 		Me.DelFile(Me.ManagePath, False)
 	End Sub
 

@@ -436,9 +436,6 @@ Partial Public Class Form1
             End If
             Exit Sub
         ElseIf Button = 6 Then
-            ' The Handles clauses decide the action, not the method names. mnuEdit_SelInvert.Click
-            ' runs mnuEdit_SelAll_Click, which toggles each row, and mnuEdit_SelAll.Click runs
-            ' mnuEdit_SelInvert_Click, which selects every row.
             Me.mnuEdit_SelInvert.PerformClick()
         ElseIf Button = 5 Then
             DeselectAll()
@@ -465,9 +462,9 @@ Partial Public Class Form1
         CalculateTotalSize()
     End Sub
     ''' <summary>
-    ''' This handles mnuEdit_SelInvert.Click and flips the selection of each row.
+    ''' Flips the selection of each row.
     ''' </summary>
-    Private Sub mnuEdit_SelAll_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuEdit_SelInvert.Click
+    Private Sub mnuEdit_SelInvert_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuEdit_SelInvert.Click
         Try
             lblsize.Text = GetResourceString("msgSelectInvert")
             Application.DoEvents()
@@ -489,9 +486,9 @@ Partial Public Class Form1
         End Try
     End Sub
     ''' <summary>
-    ''' This handles mnuEdit_SelAll.Click and selects every row.
+    ''' Selects every row.
     ''' </summary>
-    Private Sub mnuEdit_SelInvert_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuEdit_SelAll.Click
+    Private Sub mnuEdit_SelAll_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuEdit_SelAll.Click
         Try
             lblsize.Text = GetResourceString("msgSelecting")
             Application.DoEvents()

@@ -771,7 +771,7 @@ Partial Public Class Form1
         End If
     End Sub
 
-    Private Sub MenuItem64_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmnuAtrrSingle.Click
+    Private Sub cmnuAtrrSingle_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmnuAtrrSingle.Click
         Me.mnuEdit_AttrSingle.PerformClick()
     End Sub
 
@@ -781,7 +781,7 @@ Partial Public Class Form1
 
 #Region " Multiple Files "
 
-    Private Sub MenuItem66_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmnuAtrrMulti.Click
+    Private Sub cmnuAtrrMulti_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmnuAtrrMulti.Click
         Dim chAttribMulti As New frmChAttribMulty(currentCulture)
 
         AddHandler chAttribMulti.HiddenFile, AddressOf Me.ChangeHidden

@@ -32,7 +32,7 @@ Partial Public Class Form1
     Private Sub mnuSearchInFile_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuSearchInFile.Click
         cmnuSearchFile.PerformClick()
     End Sub
-    Private Sub mnuSearchFile_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmnuSearchFile.Click
+    Private Sub cmnuSearchFile_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmnuSearchFile.Click
         MoverActivate = False
         Dim Dlg As New frmFindInFile(ManagePath, currentCulture)
         AddHandler Dlg.Closed, AddressOf Me.OnmnuSearchFile_Closed
@@ -44,7 +44,7 @@ Partial Public Class Form1
     Private Sub mnuEdit_DeselectAll_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuEdit_DeselectAll.Click
         DeselectAll()
     End Sub
-    Private Sub muEdit_ShowSelection_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuEdit_ShowSelection.Click
+    Private Sub mnuEdit_ShowSelection_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuEdit_ShowSelection.Click
         Try
             ' With no selection, indexing SelectedItems throws, and the error is shown instead.
             lvFiles.EnsureVisible(lvFiles.SelectedItems(0).Index)
@@ -59,22 +59,22 @@ Partial Public Class Form1
             Exit Sub
         End If
     End Sub
-    Private Sub Menuitem60_click(ByVal Sender As System.Object, ByVal E As System.EventArgs) Handles mnuPath_Browse.Click
+    Private Sub mnuPath_Browse_Click(ByVal Sender As System.Object, ByVal E As System.EventArgs) Handles mnuPath_Browse.Click
         Me.Button1.PerformClick()
     End Sub
-    Private Sub Menuitem54_click(ByVal Sender As System.Object, ByVal E As System.EventArgs) Handles mnuPath_ToC.Click
+    Private Sub mnuPath_ToC_Click(ByVal Sender As System.Object, ByVal E As System.EventArgs) Handles mnuPath_ToC.Click
         mnuCD_C.PerformClick()
     End Sub
-    Private Sub Menuitem55_click(ByVal Sender As System.Object, ByVal E As System.EventArgs) Handles mnuPath_ToD.Click
+    Private Sub mnuPath_ToD_Click(ByVal Sender As System.Object, ByVal E As System.EventArgs) Handles mnuPath_ToD.Click
         mnuCD_D.PerformClick()
     End Sub
-    Private Sub Menuitem56_click(ByVal Sender As System.Object, ByVal E As System.EventArgs) Handles mnuPath_ToClipBoard.Click
+    Private Sub mnuPath_ToClipBoard_Click(ByVal Sender As System.Object, ByVal E As System.EventArgs) Handles mnuPath_ToClipBoard.Click
         mnuCD_ClipB.PerformClick()
     End Sub
     Private Sub mnuPath_UPOLV_click(ByVal Sender As System.Object, ByVal E As System.EventArgs) Handles mnuPath_UPOLV.Click
         mnuOneLev.PerformClick()
     End Sub
-    Private Sub Menuitem60_select(ByVal Sender As System.Object, ByVal E As System.EventArgs) Handles mnuPath_Browse.Select
+    Private Sub mnuPath_Browse_Select(ByVal Sender As System.Object, ByVal E As System.EventArgs) Handles mnuPath_Browse.Select
         Me.lblsize.Text = GetResourceString("msgReady")
     End Sub
     Private Sub mnuManageFav_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuManageFav.Click
@@ -114,7 +114,7 @@ Partial Public Class Form1
     Private Sub MenuItem72_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem72.Click
         mnuManageFav.PerformClick()
     End Sub
-    Private Sub MenuItem75_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuPath_Favs_Manage.Click
+    Private Sub mnuPath_Favs_Manage_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuPath_Favs_Manage.Click
         mnuManageFav.PerformClick()
     End Sub
     ''' <summary>
@@ -178,7 +178,7 @@ Partial Public Class Form1
             End If
         Next
     End Sub
-    Private Sub MenuItem70_Popup(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmnuFavFolders.Popup
+    Private Sub cmnuFavFolders_Popup(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmnuFavFolders.Popup
         Dim I As Integer = cmnuFavFolders.MenuItems.Count
         ' Removes from the end down to index 2, keeping the first two fixed items, then rebuilds
         ' the list so favourites are not added again each time the menu opens.
@@ -204,7 +204,7 @@ Partial Public Class Form1
             Me.mnuPath_FavDirsPick.Enabled = True
         End If
     End Sub
-    Private Sub MenuItem80_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmnuFavAdd.Click
+    Private Sub cmnuFavAdd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmnuFavAdd.Click
         ' Builds the default favourite name from the path. "C:\Temp\Docs" and "C:\Temp\Docs\" both
         ' give "Docs". "C:\" gives "C:". A path without a separator gives "Drive " plus its root.
         Dim I As Integer = Me.lblSpath.Text.LastIndexOf(System.IO.Path.DirectorySeparatorChar)
@@ -257,7 +257,7 @@ Restart:
             End If
         End If
     End Sub
-    Private Sub MenuItem79_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuPath_AddFav.Click
+    Private Sub mnuPath_AddFav_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuPath_AddFav.Click
         cmnuFavAdd.PerformClick()
     End Sub
     Private Sub SetPath(ByVal sender As Object, ByVal apath As String)
@@ -325,7 +325,7 @@ Restart:
     Private Sub mnuSplitF_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuSplitF.Click
         mnuSplit.PerformClick()
     End Sub
-    Private Sub MenuItem69_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmnuJoinMulti.Click
+    Private Sub cmnuJoinMulti_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmnuJoinMulti.Click
         ' ReDim takes an upper bound, so this makes Count + 1 slots; the last one stays Nothing
         ' and RemoveFiles skips it.
         ReDim OpFiles(lvFiles.SelectedItems.Count)
@@ -468,7 +468,7 @@ Restart:
 
 #Region " Encrypt & Decrypt "
 
-    Private Sub mnuDecrypt_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmnuDecrypt.Click
+    Private Sub cmnuDecrypt_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmnuDecrypt.Click
         MoverActivate = False
         Try
             Dim Dlg As New frmSimpleFile(False, ManagePath, currentCulture)

@@ -753,7 +753,7 @@ Partial Public Class Form1
     ''' <summary>
     ''' Called by ckbOptimize_CheckedChanged when Optimize is turned on (also while the form is
     ''' built, since the box starts checked), which then sets the ready text again. Like the other
-    ''' status-only handlers (MenuItem2_Click) it only shows the ready text.
+    ''' status-only handlers (mnuFile_OpenWith_Click) it only shows the ready text.
     ''' </summary>
     Private Sub MenuItem21_Click(ByVal sender As Object, ByVal e As EventArgs)
         lblsize.Text = GetResourceString("msgReady")

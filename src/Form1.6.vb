@@ -484,7 +484,7 @@ Partial Public Class Form1
 #End Region
 
 #Region "Basic MenuItems - Quit, Exit"
-    Private Sub MenuItem6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuFile_Quit.Click
+    Private Sub mnuFile_Quit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuFile_Quit.Click
         Me.stopSrch = True
         Me.lvFiles.EndUpdate()
         Close()
@@ -493,7 +493,7 @@ Partial Public Class Form1
 #End Region
 
 #Region "About"
-    Private Sub MenuItem15_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuHelp_About.Click
+    Private Sub mnuHelp_About_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuHelp_About.Click
         Me.MoverActivate = False
         Dim about As New frmAbout(Me.currentCulture)
         about.ShowDialog()

@@ -40,7 +40,7 @@ Public Class frmFavPick
         Me.Close()
     End Sub
 
-    Private Sub lbItems_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lbFItems.SelectedIndexChanged
+    Private Sub lbFItems_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lbFItems.SelectedIndexChanged
         If Me.lbFItems.Items.Count > 0 Then
             If Me.lbFItems.SelectedIndex > -1 Then
                 ' The match is by name, so duplicate names always resolve to the first such

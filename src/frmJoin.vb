@@ -175,7 +175,7 @@ Public Class frmJoin
         End If
 
     End Sub
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnBrowse.Click
+    Private Sub btnBrowse_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnBrowse.Click
         sfd.FileName = txtOut.Text
         If sfd.ShowDialog = DialogResult.OK Then
             txtOut.Text = sfd.FileName
@@ -294,7 +294,7 @@ Public Class frmJoin
         Me.Close()
     End Sub
 
-    Private Sub MenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuRemoveItem.Click
+    Private Sub mnuRemoveItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuRemoveItem.Click
         If lvFiles.SelectedItems.Count > 0 Then
             ' Removing from the highest selected index down keeps the lower indices valid.
             For i As Integer = lvFiles.SelectedIndices.Count - 1 To 0 Step -1

@@ -46,12 +46,12 @@ Partial Public Class frmSelectByName
         llMore.Enabled = False
     End Sub
 
-    Private Sub Button1_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnClose.Click
+    Private Sub btnClose_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnClose.Click
         'Close the form 
         Me.Close()
     End Sub
 
-    Private Sub Button2_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnSelect.Click
+    Private Sub btnSelect_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnSelect.Click
         'Raise the event Slect()
         RaiseEvent Slect(Me, Me.txtSelText.Text, chbIC.Checked, chbE.Checked, Checkstate, Action.SelectItems)
     End Sub
@@ -73,7 +73,7 @@ Partial Public Class frmSelectByName
     ''' This also runs when rbFileName is unchecked, so Checkstate is recomputed from all three
     ''' buttons rather than assumed from the sender.
     ''' </summary>
-    Private Sub RadioButton1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rbFileName.CheckedChanged
+    Private Sub rbFileName_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rbFileName.CheckedChanged
         'get the checks state
         If Me.rbFileName.Checked = True Then
             Checkstate = Checks.FileName
@@ -98,7 +98,7 @@ Partial Public Class frmSelectByName
         Me.txtSelText.Select(Me.txtSelText.Text.Length, 1)
     End Sub
 
-    Private Sub Button3_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnRemove.Click
+    Private Sub btnRemove_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnRemove.Click
         'Delete text from the List
         RaiseEvent Slect(Me, Me.txtSelText.Text, chbIC.Checked, chbE.Checked, Checkstate, Action.Remove)
         Me.txtSelText.Select()
@@ -109,7 +109,7 @@ Partial Public Class frmSelectByName
     ''' Checkstate is not set here; moving to rbExt unchecks rbFileName or rbDir, and that button's
     ''' handler records Checks.Extension.
     ''' </summary>
-    Private Sub RadioButton2_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rbExt.CheckedChanged
+    Private Sub rbExt_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rbExt.CheckedChanged
         'Disable the exact weights
         Me.chbE.Enabled = False
         Me.txtSelText.Select()
@@ -127,7 +127,7 @@ Partial Public Class frmSelectByName
     ''' Like the rbFileName handler, this also runs on uncheck, so it reads all three buttons to
     ''' find the new choice.
     ''' </summary>
-    Private Sub RadioButton3_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rbDir.CheckedChanged
+    Private Sub rbDir_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rbDir.CheckedChanged
         'Get the checks state and enable action
         If Me.rbFileName.Checked = True Then
             Checkstate = Checks.FileName

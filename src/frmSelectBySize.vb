@@ -51,12 +51,12 @@ Public Class frmSelectBySize
         Return box.Value
     End Function
 
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnClose.Click
+    Private Sub btnClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnClose.Click
 
         Me.Close()
     End Sub
 
-    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSelect.Click
+    Private Sub btnSelect_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSelect.Click
         RaiseEvent SelectI(Me, Format(Shown(nudFrom)), Format(Shown(nudTo)), cboType.Text, Action.SelectItems)
     End Sub
 
@@ -64,7 +64,7 @@ Public Class frmSelectBySize
         RaiseEvent SelectI(Me, Format(Shown(nudFrom)), Format(Shown(nudTo)), cboType.Text, Action.Add)
     End Sub
 
-    Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnRemove.Click
+    Private Sub btnRemove_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnRemove.Click
         RaiseEvent SelectI(Me, Format(Shown(nudFrom)), Format(Shown(nudTo)), cboType.Text, Action.Remove)
     End Sub
 

@@ -103,7 +103,7 @@ Public Class frmSplitFile
         loadf = False
     End Sub
 
-    Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSplit.Click
+    Private Sub btnSplit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSplit.Click
         If txtOut.Text = "" Then
             MessageBox.Show("Enter valid Output directory!", "Warning")
             Exit Sub
@@ -275,7 +275,7 @@ Public Class frmSplitFile
         End If
     End Sub
 
-    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCancel.Click
+    Private Sub btnCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCancel.Click
         RaiseEvent SplitCompleted()
         Me.Close()
     End Sub
