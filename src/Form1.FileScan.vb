@@ -74,8 +74,8 @@ Partial Public Class Form1
                         ' This keeps the trailing separator, as the per-folder overloads do, since
                         ' the readers join the folder column and the name. Example:
                         ' "C:\Docs\a.txt" gives "C:\Docs\", and "C:\a.txt" gives "Drive C:\".
-                        Dim ccp As String = CStr(.FullName).Substring(0, .FullName.LastIndexOf(System.IO.Path.DirectorySeparatorChar) + 1)
-                        If ccp.Length <= 3 Then ccp = "Drive " & CStr(ccp)
+                        Dim ccp As String = .FullName.Substring(0, .FullName.LastIndexOf(System.IO.Path.DirectorySeparatorChar) + 1)
+                        If ccp.Length <= 3 Then ccp = "Drive " & ccp
 
                         If (System.IO.File.GetAttributes(.FullName) And FileAttributes.Hidden) = FileAttributes.Hidden Then
                             item.ForeColor = GP.HFC
@@ -130,8 +130,8 @@ Partial Public Class Form1
                             item.ForeColor = Color.CornflowerBlue
                             ExactWord = False
                         End If
-                        Dim ccp As String = CStr(.FullName).Substring(0, .FullName.LastIndexOf(System.IO.Path.DirectorySeparatorChar) + 1)
-                        If ccp.Length <= 3 Then ccp = "Drive " & CStr(ccp)
+                        Dim ccp As String = .FullName.Substring(0, .FullName.LastIndexOf(System.IO.Path.DirectorySeparatorChar) + 1)
+                        If ccp.Length <= 3 Then ccp = "Drive " & ccp
 
                         If (System.IO.File.GetAttributes(.FullName) And FileAttributes.Hidden) = FileAttributes.Hidden Then
                             item.ForeColor = GP.HFC
@@ -208,8 +208,8 @@ Partial Public Class Form1
                                 item_.ForeColor = Color.CornflowerBlue
                                 ExactWord = False
                             End If
-                            Dim ccp As String = CStr(.FullName).Substring(0, .FullName.LastIndexOf(System.IO.Path.DirectorySeparatorChar) + 1)
-                            If ccp.Length <= 3 Then ccp = "Drive " & CStr(ccp)
+                            Dim ccp As String = .FullName.Substring(0, .FullName.LastIndexOf(System.IO.Path.DirectorySeparatorChar) + 1)
+                            If ccp.Length <= 3 Then ccp = "Drive " & ccp
 
                             If (System.IO.File.GetAttributes(.FullName) And FileAttributes.Hidden) = FileAttributes.Hidden Then
                                 item_.ForeColor = GP.HFC
@@ -259,8 +259,8 @@ Partial Public Class Form1
                                 item_.ForeColor = Color.CornflowerBlue
                                 ExactWord = False
                             End If
-                            Dim ccp As String = CStr(.FullName).Substring(0, .FullName.LastIndexOf(System.IO.Path.DirectorySeparatorChar) + 1)
-                            If ccp.Length <= 3 Then ccp = "Drive " & CStr(ccp)
+                            Dim ccp As String = .FullName.Substring(0, .FullName.LastIndexOf(System.IO.Path.DirectorySeparatorChar) + 1)
+                            If ccp.Length <= 3 Then ccp = "Drive " & ccp
 
                             If (System.IO.File.GetAttributes(.FullName) And FileAttributes.Hidden) = FileAttributes.Hidden Then
                                 item_.ForeColor = GP.HFC

@@ -349,12 +349,12 @@ Partial Public Class Form1
         With myFileInfo
             myItem = New ListViewItem(.Name)
             SyncLock myItem
-                If (CType(System.IO.File.GetAttributes(.FullName), Integer) And CType(System.IO.FileAttributes.Hidden, Integer)) = CType(System.IO.FileAttributes.Hidden, Integer) Then
+                If (System.IO.File.GetAttributes(.FullName) And System.IO.FileAttributes.Hidden) = System.IO.FileAttributes.Hidden Then
                     myItem.ForeColor = GP.HFC
                 End If
                 ' Checked after the hidden test, so a file that is both hidden and system gets the
                 ' system colour.
-                If (CType(System.IO.File.GetAttributes(.FullName), Integer) And CType(System.IO.FileAttributes.System, Integer)) = CType(System.IO.FileAttributes.System, Integer) Then
+                If (System.IO.File.GetAttributes(.FullName) And System.IO.FileAttributes.System) = System.IO.FileAttributes.System Then
                     myItem.ForeColor = GP.SFC
                 End If
 

@@ -296,7 +296,7 @@ Restart:
             Dim Dlg As New frmSplitFile(currentCulture)
             ' The System attribute is checked bitwise, because other attributes can be set at the
             ' same time.
-            If (CInt(File.GetAttributes(ManagePath)) And FileAttributes.System) = FileAttributes.System Then
+            If (File.GetAttributes(ManagePath) And FileAttributes.System) = FileAttributes.System Then
                 Dlg.IsSystem = True
             Else
                 Dlg.IsSystem = False

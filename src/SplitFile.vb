@@ -40,7 +40,7 @@ Public Class SplitFile
                 Using dst As New FileStream(Path.Combine(outputDir, partName), FileMode.Create, FileAccess.Write)
                     Dim left As Long = partSize
                     Do While left > 0
-                        Dim read As Integer = src.Read(buffer, 0, CInt(Math.Min(CLng(buffer.Length), left)))
+                        Dim read As Integer = src.Read(buffer, 0, CInt(Math.Min(buffer.Length, left)))
                         If read = 0 Then Exit Do
                         dst.Write(buffer, 0, read)
                         left -= read
