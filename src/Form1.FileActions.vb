@@ -419,7 +419,7 @@ Partial Public Class Form1
     ''' joining is offered only when no join is running.
     ''' </summary>
     Private Sub cmMSelect_Popup(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmMSelect.Popup
-        Me.cmnuContainingM.Enabled = Me.ChecSelectedDirs()
+        Me.cmnuContainingM.Enabled = Me.CheckSelectedDirs()
         Me.cmnuJoinMulti.Enabled = Not Me.Joining
     End Sub
 

@@ -213,7 +213,7 @@ Partial Public Class Form1
 				'Check if selected files from active window only are just folder
 				'This is the only case that multi-files can be openned in their
 				'folders simultanioualy by single click.
-				If Me.ChecSelectedDirs Then
+				If Me.CheckSelectedDirs Then
 					Me.mnuFile_showfld_multi.Visible = True
 					Me.mnuFile_showfld_multi.Shortcut = Shortcut.F4
 				Else
@@ -817,7 +817,7 @@ Partial Public Class Form1
 	End Sub
 
 	Private Sub mnuFile_showfld_multi_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuFile_showfld_multi.Click
-		' Reuses the single-folder handler. This item is visible only when ChecSelectedDirs
+		' Reuses the single-folder handler. This item is visible only when CheckSelectedDirs
 		' passed.
 		Me.mnuFile_OpenFolder.PerformClick()
 	End Sub

@@ -79,7 +79,7 @@ Partial Public Class Form1
             End Try
         End If
     End Function
-    Private Function ChecSelectedDirs() As Boolean
+    Private Function CheckSelectedDirs() As Boolean
         If lvFiles.SelectedItems.Count > 0 Then
             Dim CurrDir As String = ""
             ' The first selected item's folder is the reference; the result is True only when

@@ -263,7 +263,7 @@ Partial Public Class Form1
 #Region "DESELECT"
     Private Sub mnuEdit_SelByName_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuEdit_SelByName.Click
         Dim frm As New frmSelectByName(currentCulture)
-        AddHandler frm.Slect, AddressOf Me.OnSelTextChqange
+        AddHandler frm.Slect, AddressOf Me.OnSelTextChange
         AddHandler frm.Closed, AddressOf Me.SetNormalStatus
         ' Tool windows open at a fixed offset of 280, 180 pixels from this form's top-left corner.
         frm.Location = New Point(Me.Location.X + 280, Me.Location.Y + 180)
@@ -277,7 +277,7 @@ Partial Public Class Form1
     ''' inverts. CS picks the text that is compared: 1 is the extension, 0 is the name without
     ''' extension, and any other value is SubItems(1).
     ''' </summary>
-    Public Sub OnSelTextChqange(ByVal src As frmSelectByName, ByVal text As String, ByVal ICase As Boolean, ByVal WholeWords As Boolean, ByVal CS As Byte, ByVal Button As Byte)
+    Public Sub OnSelTextChange(ByVal src As frmSelectByName, ByVal text As String, ByVal ICase As Boolean, ByVal WholeWords As Boolean, ByVal CS As Byte, ByVal Button As Byte)
         SetActiveStatus()
         lblsize.Text = GetResourceString("msgSelecting")
         ' This lets the status label repaint before the loops below hold the UI thread.
@@ -553,7 +553,7 @@ Partial Public Class Form1
 
     End Sub
     ''' <summary>
-    ''' Act uses the same codes as Button in OnSelTextChqange. FromS and ToS are inclusive byte
+    ''' Act uses the same codes as Button in OnSelTextChange. FromS and ToS are inclusive byte
     ''' bounds on FileInfo.Length, so 1024 and 2048 match files of 1,024 through 2,048 bytes.
     ''' </summary>
     Public Sub OnSelSizeChange(ByVal src As frmSelectBySize, ByVal FromS As Long, ByVal ToS As Long, ByVal Type As String, ByVal Act As Byte)
