@@ -49,8 +49,8 @@ Partial Public Class Form1
             Dim itemColl As New StringCollection
             mIndexCounter = 0
             mUserPatterns.Clear()
-            If vws.Length > 35 Then
-                While mIndexCounter <= 34
+            If vws.Length > mMaxUserPatterns Then
+                While mIndexCounter <= mMaxUserPatterns - 1
                     itemColl.Add(vws(mIndexCounter))
                     mIndexCounter += 1
                 End While
@@ -252,8 +252,8 @@ Partial Public Class Form1
             Dim itemColl As New StringCollection
             mIndexCounter = 0
             mUserPatterns.Clear()
-            If vws.Length > 35 Then
-                While mIndexCounter <= 34
+            If vws.Length > mMaxUserPatterns Then
+                While mIndexCounter <= mMaxUserPatterns - 1
                     itemColl.Add(vws(mIndexCounter))
                     mIndexCounter += 1
                 End While
