@@ -588,6 +588,8 @@ Partial Public Class Form1
     ''' search; otherwise FullFindWhat is the only pattern.
     ''' </summary>
     Private Sub WaitCallBProc(ByVal state As Object, ByVal Timedout As Boolean)
+        ' A stopped search that ends after the next one has begun must not end that one.
+        Dim searchNo As Integer = mSearchNo
 
         'Search for files here
 
@@ -606,7 +608,7 @@ Partial Public Class Form1
         End If
 
         ' This is reached after every search path, including a stop or a caught error.
-        EnableGUI_OneThread()
+        If searchNo = mSearchNo Then EnableGUI_OneThread()
 
     End Sub
 

@@ -131,6 +131,8 @@ Partial Public Class Form1
         ' A stop requested before this task starts resets the bar and re-enables the GUI without
         ' scanning anything.
         If stopSrch Then OnUI(Sub() pb.Value = 0) : EnableGUI() : Exit Sub
+        ' A task that reaches the end after the next search has begun must not end that one.
+        Dim searchNo As Integer = mSearchNo
         Dim Task As TaskInfo
         Task = state
         Dim rIndex As Integer
@@ -185,7 +187,7 @@ Partial Public Class Form1
                     .Handle.Unregister(Nothing)
                 End If
             End With
-            If (EnableNum = temThredNum) Or stopSrch Then EnableGUI()
+            If searchNo = mSearchNo AndAlso ((EnableNum = temThredNum) Or stopSrch) Then EnableGUI()
         Catch eX As Exception
             ShowError(eX, GetResourceString("errUnexpected"))
             stopSrch = True
