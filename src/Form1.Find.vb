@@ -575,7 +575,7 @@ Partial Public Class Form1
         If ckbOptimize.Checked = True Then
             ckbInclude.Checked = True
             ckbInclude.Enabled = False
-            MenuItem21_Click(sender, e) : lblsize.Text = GetResourceString("msgReady")
+            ShowReady(sender, e) : lblsize.Text = GetResourceString("msgReady")
         Else
             ckbInclude.Enabled = True
             lblsize.Text = GetResourceString("msgReady")

@@ -755,7 +755,7 @@ Partial Public Class Form1
     ''' built, since the box starts checked), which then sets the ready text again. Like the other
     ''' status-only handlers (mnuFile_OpenWith_Click) it only shows the ready text.
     ''' </summary>
-    Private Sub MenuItem21_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub ShowReady(ByVal sender As Object, ByVal e As EventArgs)
         lblsize.Text = GetResourceString("msgReady")
     End Sub
 #End Region
