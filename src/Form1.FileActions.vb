@@ -395,10 +395,8 @@ Partial Public Class Form1
         Try
             sw = New StreamWriter(Me.sfd.FileName, False, System.Text.Encoding.UTF8)
             For Each lvi As ListViewItem In Me.lvFiles.Items
-                ' The folder column may lack its trailing separator.
-                Dim aFile As String = lvi.SubItems(1).Text
-                If Not aFile.EndsWith(Path.DirectorySeparatorChar) Then aFile &= Path.DirectorySeparatorChar
-                aFile &= lvi.Text
+                ' The folder column may lack its trailing separator; Path.Combine adds it then.
+                Dim aFile As String = Path.Combine(lvi.SubItems(1).Text, lvi.Text)
                 If aFile.StartsWith("Drive ") Then aFile = aFile.Substring(6)
                 sw.WriteLine(aFile & vbTab & lvi.SubItems(2).Text & vbTab & lvi.SubItems(3).Text)
             Next

@@ -347,10 +347,8 @@ Partial Public Class Form1
 
 			For Each lvi In lvFiles.Items
 				With lvi
-					' Folder text and file name are joined, with a separator added only when the folder text lacks one.
-					Dim aFile As String = .SubItems(1).Text
-					If Not aFile.EndsWith(Path.DirectorySeparatorChar) Then aFile += Path.DirectorySeparatorChar
-					aFile += .Text
+					' Path.Combine adds a separator only when the folder text lacks one.
+					Dim aFile As String = Path.Combine(.SubItems(1).Text, .Text)
 					If aFile.StartsWith("Drive ") = True Then aFile = aFile.Substring(6)
 					If File.Exists(aFile) = False Then
 						'Remove Item
@@ -404,9 +402,7 @@ Partial Public Class Form1
 
             For Each lvi In lvFiles.Items
                 With lvi
-                    Dim aFile As String = .SubItems(1).Text
-                    If Not aFile.EndsWith(Path.DirectorySeparatorChar) Then aFile += Path.DirectorySeparatorChar
-                    aFile += .Text
+                    Dim aFile As String = Path.Combine(.SubItems(1).Text, .Text)
                     If aFile.StartsWith("Drive ") = True Then aFile = aFile.Substring(6)
                     If File.Exists(aFile) = False Then
                         'Remove Item
@@ -456,11 +452,7 @@ Partial Public Class Form1
 				Me.lblsize.Text = Me.GetResourceString("msgReady")
 				Try
 					With Me.lvFiles
-						If (.SelectedItems(0).SubItems(1).Text.EndsWith(Path.DirectorySeparatorChar)) Then
-							Me.ManagePath = .SelectedItems(0).SubItems(1).Text + .SelectedItems(0).Text
-						Else
-							Me.ManagePath = .SelectedItems(0).SubItems(1).Text + Path.DirectorySeparatorChar + .SelectedItems(0).Text
-						End If
+						Me.ManagePath = Path.Combine(.SelectedItems(0).SubItems(1).Text, .SelectedItems(0).Text)
 						If Me.ManagePath.StartsWith("Drive ") = True Then Me.ManagePath = Me.ManagePath.Substring(6)
 						Me.nameInx = .SelectedIndices(0)
 					End With
