@@ -292,8 +292,8 @@ Partial Public Class Form1
 
             'SELECT
             If ICase = True Then
-                ' In whole-word mode, text is placed inside \b...\b as a regex pattern without
-                ' escaping, so characters such as . or * keep their regex meaning.
+                ' In whole-word mode, text is escaped and placed inside \b...\b, so characters
+                ' such as ( or . match only themselves.
                 If WholeWords = True Then
                     text = text.ToLower
                     For Each LVItem As ListViewItem In lvFiles.Items
@@ -307,7 +307,7 @@ Partial Public Class Form1
                         Else
                             tempName = LVItem.SubItems(1).Text.ToLower
                         End If
-                        If System.Text.RegularExpressions.Regex.IsMatch(tempName, "\b" & text & "\b", System.Text.RegularExpressions.RegexOptions.IgnoreCase + System.Text.RegularExpressions.RegexOptions.CultureInvariant) Then
+                        If System.Text.RegularExpressions.Regex.IsMatch(tempName, "\b" & System.Text.RegularExpressions.Regex.Escape(text) & "\b", System.Text.RegularExpressions.RegexOptions.IgnoreCase + System.Text.RegularExpressions.RegexOptions.CultureInvariant) Then
                             lvFiles.Items(LVItem.Index).Selected = True
                         End If
                     Next
@@ -339,7 +339,7 @@ Partial Public Class Form1
                         Else
                             tempName = " " & LVItem.SubItems(1).Text & " "
                         End If
-                        If System.Text.RegularExpressions.Regex.IsMatch(tempName, "\b" & text & "\b", System.Text.RegularExpressions.RegexOptions.CultureInvariant) Then
+                        If System.Text.RegularExpressions.Regex.IsMatch(tempName, "\b" & System.Text.RegularExpressions.Regex.Escape(text) & "\b", System.Text.RegularExpressions.RegexOptions.CultureInvariant) Then
                             lvFiles.Items(LVItem.Index).Selected = True
                         End If
                     Next
@@ -372,7 +372,7 @@ Partial Public Class Form1
                         Else
                             tempName = " " & LVItem.SubItems(1).Text.ToLower & " "
                         End If
-                        If System.Text.RegularExpressions.Regex.IsMatch(tempName, "\b" & text & "\b", System.Text.RegularExpressions.RegexOptions.IgnoreCase + System.Text.RegularExpressions.RegexOptions.CultureInvariant) Then
+                        If System.Text.RegularExpressions.Regex.IsMatch(tempName, "\b" & System.Text.RegularExpressions.Regex.Escape(text) & "\b", System.Text.RegularExpressions.RegexOptions.IgnoreCase + System.Text.RegularExpressions.RegexOptions.CultureInvariant) Then
                             lvFiles.Items(LVItem.Index).Selected = False
                         End If
                     Next
@@ -405,7 +405,7 @@ Partial Public Class Form1
                         Else
                             tempName = " " & LVItem.SubItems(1).Text & " "
                         End If
-                        If System.Text.RegularExpressions.Regex.IsMatch(tempName, "\b" & text & "\b", System.Text.RegularExpressions.RegexOptions.CultureInvariant) Then
+                        If System.Text.RegularExpressions.Regex.IsMatch(tempName, "\b" & System.Text.RegularExpressions.Regex.Escape(text) & "\b", System.Text.RegularExpressions.RegexOptions.CultureInvariant) Then
                             lvFiles.Items(LVItem.Index).Selected = False
                         End If
                     Next

@@ -138,6 +138,14 @@ Public Class SelectTests
             Assert.Equal(".hidden.txt,alpha.txt,epsilon.log", Names(f))
             dlg.mnuInvert.PerformClick()
             Assert.Equal("Beta.TXT,delta.dat,gamma.log", Names(f))
+            ' Whole words take the text as it is: "(" is no pattern, and "alph." is no whole word here.
+            dlg.chbE.Checked = True
+            dlg.txtSelText.Text = "(1"
+            dlg.btnRemove.PerformClick()
+            dlg.txtSelText.Text = "alph."
+            dlg.btnAdd.PerformClick()
+            Assert.Equal("Beta.TXT,delta.dat,gamma.log", Names(f))
+            dlg.chbE.Checked = False
             dlg.mnuExclude.PerformClick()
             Assert.Equal(".hidden.txt,alpha.txt,epsilon.log", Names(f, False))
             Assert.True(dlg.Visible)
