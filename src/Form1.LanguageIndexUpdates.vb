@@ -440,8 +440,9 @@ Partial Public Class Form1
 #Region " HasNewVersion "
     ''' <summary>
     ''' Only the first line of the downloaded text is read, because the loop runs once. It is
-    ''' compared with this build's ProductVersion as text, not as numbers. The line is returned only
-    ''' when the comparison gives 1; every other outcome returns Nothing.
+    ''' compared with this build's ProductVersion as a version, part by part as numbers. The line is
+    ''' returned only when it is the newer; every other outcome, and a line that is no version,
+    ''' returns Nothing.
     ''' </summary>
     Private Function HasNewVersion() As String
         Dim SR As StreamReader
@@ -457,7 +458,7 @@ Partial Public Class Form1
                 If tempS Is Nothing Then
                     Exit For
                 Else
-                    If String.Compare(tempS.Trim(), Application.ProductVersion.ToString.Trim()) = 1 Then
+                    If New Version(tempS.Trim()).CompareTo(New Version(Application.ProductVersion.ToString.Trim())) = 1 Then
                         SR.Close()
                         Return tempS
                     End If
