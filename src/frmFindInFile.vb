@@ -95,6 +95,10 @@ Public Class frmFindInFile
 			cboText.SelectAll
 			
 		Catch ex as Exception
+			' An error of the search, such as a text that is no valid regular expression, is shown.
+			mHasSearch = False
+			lblStatus.ForeColor = Color.Red
+			lblStatus.Text = ex.Message
 			gb1.Enabled = True
 		End Try
 		
@@ -228,9 +232,13 @@ Public Class frmFindInFile
 			' 0, so nothing is selected.
 			txtResult.Select(PreviosIndex, PreviousLen)
 			txtResult.SelectionColor = Color.Black
-			' Find returns the first occurrence of the line text, so identical lines highlight
-			' the earliest one.
-			PreviosIndex = txtResult.Find(lvResults.SelectedItems(0).SubItems(1).Text)
+			' The matched line is found by its number, after the line breaks before it, so an equal
+			' text in an earlier line or an empty line is not taken for it.
+			Dim allText As String = txtResult.Text
+			PreviosIndex = 0
+			For n As Integer = 2 To CInt(lvResults.SelectedItems(0).Text)
+				PreviosIndex = allText.IndexOf(vbLf, PreviosIndex) + 1
+			Next
 			PreviousLen = lvResults.SelectedItems(0).SubItems(1).Text.Length
 			txtResult.Select(PreviosIndex, PreviousLen)
 			txtResult.SelectionColor = Color.Red

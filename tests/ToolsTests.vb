@@ -325,6 +325,13 @@ Public Class ToolsTests
             Assert.Equal("00003", lines("\d\D"))
             Assert.Equal("", lines("dog"))
             Assert.Equal("No match found.", dlg.lblStatus.Text)
+            ' A text that is no regular expression is reported; an empty line is marked where it stands.
+            Assert.Equal("", lines("["))
+            Assert.Equal(Color.Red, dlg.lblStatus.ForeColor)
+            Assert.NotEqual("Searching...", dlg.lblStatus.Text)
+            Assert.Equal("00005", lines("^$"))
+            dlg.lvResults.Items(0).Selected = True
+            Assert.Equal(36, dlg.txtResult.SelectionStart)
         Finally
             CloseAll(f)
         End Try
