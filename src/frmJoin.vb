@@ -269,14 +269,15 @@ Public Class frmJoin
             Return
         End If
         ' The first event carries the total size and sets the bar's range. Every later event is an
-        ' increment added to it.
+        ' increment added to it. Both are counted in whole KB, rounded up, so a total over 2 GB
+        ' fits the bar and the increments fill it.
         If pCount = 0 Then
-            pb.Maximum = p
+            pb.Maximum = (p + 1023) \ 1024
             pCount = 1
             btnJoin.Enabled = False
             btnCancel.Enabled = False
         Else
-            pb.Increment(p)
+            pb.Increment((p + 1023) \ 1024)
         End If
     End Sub
     Private pCount As Int16

@@ -225,14 +225,15 @@ Public Class frmSplitFile
             Return
         End If
         ' The first report carries the total for the progress bar, and later reports are added to
-        ' it. The buttons go off from the first report on.
+        ' it, both in whole KB, rounded up, so a file over 2 GB fits the bar and the reports fill it.
+        ' The buttons go off from the first report on.
         If pCount = 0 Then
-            pb.Maximum = p
+            pb.Maximum = (p + 1023) \ 1024
             pCount = 1
             btnSplit.Enabled = False
             btnCancel.Enabled = False
         Else
-            pb.Increment(p)
+            pb.Increment((p + 1023) \ 1024)
         End If
 
     End Sub

@@ -83,7 +83,7 @@ Public Class ToolsTests
                                      End Sub)
             Assert.Equal({"Split file"}, seen)
             Assert.Equal({262145L, 262145L, 262145L, 262142L}, PartSizes(outDir))
-            Assert.Equal(1048577, dlg.pb.Value)
+            Assert.Equal(1025, dlg.pb.Value)
             Assert.False(File.Exists(src))
             Assert.Equal(0, f.lvFiles.Items.Count)
             Assert.Contains("copy /b ""data.bin_1.prt""+""data.bin_2.prt""+""data.bin_3.prt""+""data.bin_4.prt"" ""data.bin""",
@@ -115,6 +115,26 @@ Public Class ToolsTests
             Assert.Equal(data, File.ReadAllBytes(Path.Combine(outDir, "data.bin")))
             Assert.Equal({"data.bin"}, Directory.GetFiles(outDir).Select(Function(p) Path.GetFileName(p)))
             Assert.Equal(0, f.lvFiles.Items.Count)
+
+            ' Parts of over 2 GB in all (the first one sparse): the bar takes their total, in KB. The
+            ' output's folder is missing, so the join then fails, and the parts stay.
+            Dim big = {1, 2}.Select(Function(n) Path.Combine(outDir, "big.bin_" & n & ".prt")).ToArray()
+            Using fs As New FileStream(big(0), FileMode.Create)
+                fs.SetLength(2048L * 1048576)
+            End Using
+            File.WriteAllText(big(1), "abc")
+            SelectFiles(f, big)
+            f.cmnuJoinMulti.PerformClick()
+            join = OpenForm(Of Find_File.frmJoin)()
+            join.txtOut.Text = Path.Combine(outDir, "none", "big.bin")
+            join.Text = ""
+            seen = AnswerDialogs(Sub()
+                                     join.btnJoin.PerformClick()
+                                     WaitFor(Function() join.Text = "Join parts")
+                                 End Sub)
+            Assert.Single(seen)
+            Assert.Equal(2097153, join.pb.Maximum)
+            Assert.True(File.Exists(big(0)) AndAlso File.Exists(big(1)))
         Finally
             CloseAll(f)
         End Try
@@ -157,8 +177,8 @@ Public Class ToolsTests
                               dlg.btnSplit.PerformClick()
                               WaitFor(Function() dlg.Text = "Split file")
                           End Sub)
-            Assert.Equal(2097154, dlg.pb.Maximum)
-            Assert.Equal(2097154, dlg.pb.Value)
+            Assert.Equal(2049, dlg.pb.Maximum)
+            Assert.Equal(2049, dlg.pb.Value)
         Finally
             CloseAll(f)
         End Try
